@@ -183,6 +183,163 @@ namespace dvdripperLib
         bool SetDVDImagePath(
                     [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.BStr)] 
                     string strDVDImagePath);
+        
+        // Settings read by the next InitControl, Preview and StartRip.
+        [System.Runtime.InteropServices.DispIdAttribute(200)]
+        short Language { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(201)]
+        short SubTitle { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(202)]
+        MYOUTPUT OutputType { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(203)]
+        bool UseDeinterlace { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(204)]
+        int FLVAudioBitrate { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(205)]
+        short FLVAudioChannels { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(206)]
+        int FLVAudioSampleRate { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(207)]
+        int FLVVideoBitrate { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(208)]
+        short FLVHeight { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(209)]
+        short FLVWidth { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(210)]
+        short FLVFrameRate { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(211)]
+        short MP4Width { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(212)]
+        short MP4Height { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(213)]
+        int MP4VideoBitrate { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(214)]
+        int MP4AudioBitrate { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(215)]
+        short MP4Framerate { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(216)]
+        short MP4AudioChannels { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(217)]
+        int MP4AudioSampleRate { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(218)]
+        short MP4Codec { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(219)]
+        string MP4Title { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(220)]
+        string MP4Author { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(221)]
+        string MP4Comment { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(222)]
+        string MP4Copyright { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(223)]
+        string MP4Album { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(224)]
+        double MPEGFrameRate { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(225)]
+        int MPEGAudioSampleRate { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(226)]
+        int MPEGAudioBitrate { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(227)]
+        short MPEGAudioChannels { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(228)]
+        int MPEGVideoBitrate { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(229)]
+        short MPEGWidth { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(230)]
+        short MPEGHeight { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(231)]
+        double AVIFrameRate { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(232)]
+        short AVIWidth { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(233)]
+        short AVIHeight { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(234)]
+        bool UseAudioCompressor { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(235)]
+        bool UseVideoCompressor { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(236)]
+        short AudioCompressor { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(237)]
+        short VideoCompressor { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(238)]
+        short Video3GPVideoCodec { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(239)]
+        short Video3GPAudioCodec { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(240)]
+        int Video3GPVideoBitrate { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(241)]
+        int Video3GPAudioSampleRate { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(242)]
+        short Video3GPHeight { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(243)]
+        short Video3GPWidth { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(244)]
+        int MP3BitRate { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(245)]
+        int MP3SampleRate { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(246)]
+        short WaveBitsPerSample { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(247)]
+        short WaveChannels { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(248)]
+        int WaveSamplesPerSec { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(249)]
+        short WMVProfile { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(250)]
+        string WMVCustomFileName { get; set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(251)]
+        short RMProfile { get; set; }
     }
     
     /// <summary>
@@ -655,6 +812,14 @@ namespace dvdripperLib
         MP3 = 16,
         
         RM = 17,
+        
+        MPEG4_AVI = 18,
+        
+        MPEG4_3IVX = 19,
+        
+        MPEG4_DIVX = 20,
+        
+        MPEG4_XVID = 21,
     }
     
     /// <summary>
@@ -699,6 +864,14 @@ namespace dvdripperLib
         MP3 = 16,
         
         RM = 17,
+        
+        MPEG4_AVI = 18,
+        
+        MPEG4_3IVX = 19,
+        
+        MPEG4_DIVX = 20,
+        
+        MPEG4_XVID = 21,
     }
 }
 #pragma warning restore 1591

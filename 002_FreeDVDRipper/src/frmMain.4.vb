@@ -45,13 +45,13 @@ Partial Public Class frmMain
         If btnQty1080p.Checked Then
 
         ElseIf btnQty720p.Checked Then
-
+            UpdateSettings("HD720P")
         ElseIf btnQtyHigh.Checked Then
-
+            UpdateSettings("HIGH")
         ElseIf btnQtyMed.Checked Then
-
+            UpdateSettings("MEDIUM")
         ElseIf btnQtyStd.Checked Then
-
+            UpdateSettings("STANDARD")
         End If
     End Sub
 

@@ -154,13 +154,13 @@ Partial Public Class frmMain
                 .FLVHeight = Convert.ToInt16(Me.flvHeight.Value)
                 .FLVWidth = Convert.ToInt16(Me.flvWidth.Value)
                 .FLVFrameRate = Convert.ToInt16(Me.flvFrameRate.Value)
-                .OutputType = dvdripperLib.MYOUTPUT.MV_FLV
+                .OutputType = dvdripperLib.MYOUTPUT.FLV
 
                 myFileName = "flv"
             End If
 
             If btnMP4.Checked = True Then
-                .OutputType = dvdripperLib.MYOUTPUT.MV_MPEG4
+                .OutputType = dvdripperLib.MYOUTPUT.MP4
                 .MP4Width = Convert.ToInt16(Me.mp4Width.Value)
                 .MP4Height = Convert.ToInt16(Me.mp4Height.Value)
                 .MP4VideoBitrate = Convert.ToInt32(Me.mp4VideoBitRate.Value)
@@ -182,19 +182,19 @@ Partial Public Class frmMain
                 ' The other MPEG types keep whatever MPEG values the control already holds.
                 Select Case Me.cboMpegType.SelectedIndex()
                     Case 0
-                        .OutputType = dvdripperLib.MYOUTPUT.MV_MPEG1
+                        .OutputType = dvdripperLib.MYOUTPUT.MPEG1
                     Case 1
-                        .OutputType = dvdripperLib.MYOUTPUT.MV_MPEG2
+                        .OutputType = dvdripperLib.MYOUTPUT.MPEG2
                     Case 2
-                        .OutputType = dvdripperLib.MYOUTPUT.MV_MPEG4_AVI
+                        .OutputType = dvdripperLib.MYOUTPUT.MPEG4_AVI
                     Case 3
-                        .OutputType = dvdripperLib.MYOUTPUT.MV_MPEG4_3IVX
+                        .OutputType = dvdripperLib.MYOUTPUT.MPEG4_3IVX
                     Case 4
-                        .OutputType = dvdripperLib.MYOUTPUT.MV_MPEG4_divx
+                        .OutputType = dvdripperLib.MYOUTPUT.MPEG4_DIVX
                     Case 5
-                        .OutputType = dvdripperLib.MYOUTPUT.MV_MPEG4_XVID
+                        .OutputType = dvdripperLib.MYOUTPUT.MPEG4_XVID
                     Case 6
-                        .OutputType = dvdripperLib.MYOUTPUT.MV_VCD
+                        .OutputType = dvdripperLib.MYOUTPUT.VCD_PAL
 
                         .MPEGFrameRate = CType(Me.cboMpegFrameRate.SelectedItem, Double)
                         .MPEGAudioSampleRate = CType(Me.cboAudioSampleRate.SelectedItem, Integer)
@@ -205,7 +205,7 @@ Partial Public Class frmMain
                         .MPEGHeight = Convert.ToInt16(Me.mpegHeight.Value)
 
                     Case 7
-                        .OutputType = dvdripperLib.MYOUTPUT.MV_SVCD
+                        .OutputType = dvdripperLib.MYOUTPUT.SVCD_PAL
 
                         .MPEGFrameRate = CType(Me.cboMpegFrameRate.SelectedItem, Double)
                         .MPEGAudioSampleRate = CType(Me.cboAudioSampleRate.SelectedItem, Integer)
@@ -221,7 +221,7 @@ Partial Public Class frmMain
 
             If btnAVI.Checked = True Then
 
-                .OutputType = dvdripperLib.MYOUTPUT.MV_AVI
+                .OutputType = dvdripperLib.MYOUTPUT.AVI
                 .AVIFrameRate = Convert.ToDouble(Me.txtaviframerate.Value)
                 .AVIWidth = Convert.ToInt16(Me.txtaviwidth.Value)
                 .AVIHeight = Convert.ToInt16(Me.txtaviheight.Value)
@@ -242,12 +242,12 @@ Partial Public Class frmMain
                 .Video3GPAudioSampleRate = Me.n3gpAudioSampleRate.Value
                 .Video3GPHeight = Me.n3gpheight.Value
                 .Video3GPWidth = Me.n3gpwidth.Value
-                .OutputType = dvdripperLib.MYOUTPUT.MV_3GP
+                .OutputType = dvdripperLib.MYOUTPUT.VIDEO3GP
                 myFileName = "3gp"
             End If
 
             If btnMP3.Checked Then
-                .OutputType = dvdripperLib.MYOUTPUT.MV_AudioOnly_MP3
+                .OutputType = dvdripperLib.MYOUTPUT.MP3
                 .MP3BitRate = Me.cbomp3BitRate.SelectedItem()
                 .MP3SampleRate = Me.mp3samplerate.Value()
                 myFileName = "mp3"
@@ -256,7 +256,7 @@ Partial Public Class frmMain
             If btnWMA.Checked Then
 
                 .WMVProfile = .FindWMVProfile(CType(Me.wmvAudioComboBox.SelectedItem(), String))
-                .OutputType = dvdripperLib.MYOUTPUT.MV_AudioOnly_Wma
+                .OutputType = dvdripperLib.MYOUTPUT.WMA
 
                 myFileName = "wma"
             End If
@@ -275,7 +275,7 @@ Partial Public Class frmMain
                     .WMVCustomFileName = ""
                 End If
 
-                .OutputType = dvdripperLib.MYOUTPUT.MV_WMV
+                .OutputType = dvdripperLib.MYOUTPUT.WMV
                 myFileName = "wmv"
             End If
 
@@ -283,7 +283,7 @@ Partial Public Class frmMain
                 .WaveBitsPerSample = Convert.ToInt16(Me.wavBitsPerSample.Value)
                 .WaveChannels = Convert.ToInt16(Me.wavchannels.Value)
                 .WaveSamplesPerSec = Convert.ToInt32(Me.wavsamplepersec.Value)
-                .OutputType = dvdripperLib.MYOUTPUT.MV_AudioOnly_Wav
+                .OutputType = dvdripperLib.MYOUTPUT.WAV
                 myFileName = "wav"
             End If
 
@@ -291,7 +291,7 @@ Partial Public Class frmMain
 
             If btnRMVB.Checked = True Then
                 .RMProfile = Me.cborm.SelectedIndex
-                .OutputType = dvdripperLib.MYOUTPUT.MV_RMVB
+                .OutputType = dvdripperLib.MYOUTPUT.RM
                 myFileName = "rmvb"
             End If
 
@@ -389,7 +389,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub DVDR_RipCompleted()
+    Private Sub DVDR_RipCompleted() Handles DVDR.RipCompleted
         pBar.Value = pBar.Minimum
         statusBarText.Text = xmlLang.GetElementsByTagName("readyText").Item(0).Attributes("value").Value
         currentStat = appStatus.statCompleted

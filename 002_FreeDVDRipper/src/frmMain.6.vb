@@ -76,70 +76,70 @@ Partial Public Class frmMain
       xmlDoc.LoadXml(xmlContent)
       'set Language
       'Ribbon Home
-      RibbonTabItem1.Text = xmlDoc.GetElementsByTagName("item1").Item(0).Attributes.Item("value").Value
+      RibbonTabItem1.Text = xmlDoc.GetElementsByTagName("item1").Item(0).Attributes("value").Value
       'Ribbon Settings
-      Settings.Text = xmlDoc.GetElementsByTagName("item2").Item(0).Attributes.Item("value").Value
+      Settings.Text = xmlDoc.GetElementsByTagName("item2").Item(0).Attributes("value").Value
 
       'Home
-      rbnSource.Text = xmlDoc.GetElementsByTagName("item3").Item(0).Attributes.Item("value").Value
-      btnOpenDVD.Text = xmlDoc.GetElementsByTagName("item4").Item(0).Attributes.Item("value").Value
-      btnOpenFolder.Text = xmlDoc.GetElementsByTagName("item5").Item(0).Attributes.Item("value").Value
-      rbnCopyMode.Text = xmlDoc.GetElementsByTagName("item6").Item(0).Attributes.Item("value").Value
+      rbnSource.Text = xmlDoc.GetElementsByTagName("item3").Item(0).Attributes("value").Value
+      btnOpenDVD.Text = xmlDoc.GetElementsByTagName("item4").Item(0).Attributes("value").Value
+      btnOpenFolder.Text = xmlDoc.GetElementsByTagName("item5").Item(0).Attributes("value").Value
+      rbnCopyMode.Text = xmlDoc.GetElementsByTagName("item6").Item(0).Attributes("value").Value
 
-      btnEasyMode.Text = xmlDoc.GetElementsByTagName("item7").Item(0).Attributes.Item("value").Value
-      btnExpertMode.Text = xmlDoc.GetElementsByTagName("item8").Item(0).Attributes.Item("value").Value
+      btnEasyMode.Text = xmlDoc.GetElementsByTagName("item7").Item(0).Attributes("value").Value
+      btnExpertMode.Text = xmlDoc.GetElementsByTagName("item8").Item(0).Attributes("value").Value
 
 
       'Titles Tab
-      RibbonBar5.Text = xmlDoc.GetElementsByTagName("item9").Item(0).Attributes.Item("value").Value
-      ButtonItem10.Text = xmlDoc.GetElementsByTagName("item10").Item(0).Attributes.Item("value").Value
+      RibbonBar5.Text = xmlDoc.GetElementsByTagName("item9").Item(0).Attributes("value").Value
+      ButtonItem10.Text = xmlDoc.GetElementsByTagName("item10").Item(0).Attributes("value").Value
 
-      lblSaveTo.Text = xmlDoc.GetElementsByTagName("item11").Item(0).Attributes.Item("value").Value
-      lblTitleNum.Text = xmlDoc.GetElementsByTagName("item12").Item(0).Attributes.Item("value").Value
+      lblSaveTo.Text = xmlDoc.GetElementsByTagName("item11").Item(0).Attributes("value").Value
+      lblTitleNum.Text = xmlDoc.GetElementsByTagName("item12").Item(0).Attributes("value").Value
 
-      tabExpermode.Tabs("tabTitles").Text = xmlDoc.GetElementsByTagName("item13").Item(0).Attributes.Item("value").Value
-      tabExpermode.Tabs("tabSettings").Text = xmlDoc.GetElementsByTagName("item14").Item(0).Attributes.Item("value").Value
-      tabExpermode.Tabs("tabCrop").Text = xmlDoc.GetElementsByTagName("item15").Item(0).Attributes.Item("value").Value
+      tabExpermode.Tabs("tabTitles").Text = xmlDoc.GetElementsByTagName("item13").Item(0).Attributes("value").Value
+      tabExpermode.Tabs("tabSettings").Text = xmlDoc.GetElementsByTagName("item14").Item(0).Attributes("value").Value
+      tabExpermode.Tabs("tabCrop").Text = xmlDoc.GetElementsByTagName("item15").Item(0).Attributes("value").Value
 
-      tabExpermode.Tabs("btnLoadAllTitles").Text = xmlDoc.GetElementsByTagName("item16").Item(0).Attributes.Item("value").Value
+      tabExpermode.Tabs("btnLoadAllTitles").Text = xmlDoc.GetElementsByTagName("item16").Item(0).Attributes("value").Value
 
       ' item12 is also used for lblTitleNum, and item27 for btnSubtitles. Changing one of those
       ' entries changes both controls.
-      titlesBox.Columns("clmTitle").HeaderText = xmlDoc.GetElementsByTagName("item12").Item(0).Attributes.Item("value").Value
-      titlesBox.Columns("clmLangs").HeaderText = xmlDoc.GetElementsByTagName("item17").Item(0).Attributes.Item("value").Value
-      titlesBox.Columns("clmSubtitles").HeaderText = xmlDoc.GetElementsByTagName("item27").Item(0).Attributes.Item("value").Value
-      titlesBox.Columns("clmLen").HeaderText = xmlDoc.GetElementsByTagName("item18").Item(0).Attributes.Item("value").Value
-      titlesBox.Columns("clmLinks").HeaderText = xmlDoc.GetElementsByTagName("item19").Item(0).Attributes.Item("value").Value
-      titlesBox.Columns("clmInclude").HeaderText = xmlDoc.GetElementsByTagName("item20").Item(0).Attributes.Item("value").Value
+      titlesBox.Columns("clmTitle").HeaderText = xmlDoc.GetElementsByTagName("item12").Item(0).Attributes("value").Value
+      titlesBox.Columns("clmLangs").HeaderText = xmlDoc.GetElementsByTagName("item17").Item(0).Attributes("value").Value
+      titlesBox.Columns("clmSubtitles").HeaderText = xmlDoc.GetElementsByTagName("item27").Item(0).Attributes("value").Value
+      titlesBox.Columns("clmLen").HeaderText = xmlDoc.GetElementsByTagName("item18").Item(0).Attributes("value").Value
+      titlesBox.Columns("clmLinks").HeaderText = xmlDoc.GetElementsByTagName("item19").Item(0).Attributes("value").Value
+      titlesBox.Columns("clmInclude").HeaderText = xmlDoc.GetElementsByTagName("item20").Item(0).Attributes("value").Value
 
-      rbnCopy.Text = xmlDoc.GetElementsByTagName("item21").Item(0).Attributes.Item("value").Value
-      rbnPreview.Text = xmlDoc.GetElementsByTagName("item22").Item(0).Attributes.Item("value").Value
-      chkSplitChunks.Text = xmlDoc.GetElementsByTagName("item23").Item(0).Attributes.Item("value").Value
+      rbnCopy.Text = xmlDoc.GetElementsByTagName("item21").Item(0).Attributes("value").Value
+      rbnPreview.Text = xmlDoc.GetElementsByTagName("item22").Item(0).Attributes("value").Value
+      chkSplitChunks.Text = xmlDoc.GetElementsByTagName("item23").Item(0).Attributes("value").Value
 
-      Label1.Text = xmlDoc.GetElementsByTagName("item24").Item(0).Attributes.Item("value").Value
-      LabelX1.Text = xmlDoc.GetElementsByTagName("item28").Item(0).Attributes.Item("value").Value
+      Label1.Text = xmlDoc.GetElementsByTagName("item24").Item(0).Attributes("value").Value
+      LabelX1.Text = xmlDoc.GetElementsByTagName("item28").Item(0).Attributes("value").Value
 
-      btnMovie.Text = xmlDoc.GetElementsByTagName("item25").Item(0).Attributes.Item("value").Value
-      btnExtras.Text = xmlDoc.GetElementsByTagName("item26").Item(0).Attributes.Item("value").Value
-      btnSubtitles.Text = xmlDoc.GetElementsByTagName("item27").Item(0).Attributes.Item("value").Value
+      btnMovie.Text = xmlDoc.GetElementsByTagName("item25").Item(0).Attributes("value").Value
+      btnExtras.Text = xmlDoc.GetElementsByTagName("item26").Item(0).Attributes("value").Value
+      btnSubtitles.Text = xmlDoc.GetElementsByTagName("item27").Item(0).Attributes("value").Value
 
-      superTabOutPut.Tabs("tabOutFormat").Text = xmlDoc.GetElementsByTagName("item29").Item(0).Attributes.Item("value").Value
-      superTabOutPut.Tabs("tabEasyOutQuality").Text = xmlDoc.GetElementsByTagName("item30").Item(0).Attributes.Item("value").Value
+      superTabOutPut.Tabs("tabOutFormat").Text = xmlDoc.GetElementsByTagName("item29").Item(0).Attributes("value").Value
+      superTabOutPut.Tabs("tabEasyOutQuality").Text = xmlDoc.GetElementsByTagName("item30").Item(0).Attributes("value").Value
 
-      rbnOutputFormats.Text = xmlDoc.GetElementsByTagName("item31").Item(0).Attributes.Item("value").Value
+      rbnOutputFormats.Text = xmlDoc.GetElementsByTagName("item31").Item(0).Attributes("value").Value
 
-      RibbonBar1.Text = xmlDoc.GetElementsByTagName("item32").Item(0).Attributes.Item("value").Value
-      ButtonItem3.Text = xmlDoc.GetElementsByTagName("item45").Item(0).Attributes.Item("value").Value
-      ButtonItem4.Text = xmlDoc.GetElementsByTagName("item46").Item(0).Attributes.Item("value").Value
+      RibbonBar1.Text = xmlDoc.GetElementsByTagName("item32").Item(0).Attributes("value").Value
+      ButtonItem3.Text = xmlDoc.GetElementsByTagName("item45").Item(0).Attributes("value").Value
+      ButtonItem4.Text = xmlDoc.GetElementsByTagName("item46").Item(0).Attributes("value").Value
 
-      RibbonBar2.Text = xmlDoc.GetElementsByTagName("item47").Item(0).Attributes.Item("value").Value
-      ButtonItem5.Text = xmlDoc.GetElementsByTagName("item48").Item(0).Attributes.Item("value").Value
-      ButtonItem17.Text = xmlDoc.GetElementsByTagName("item49").Item(0).Attributes.Item("value").Value
-      ButtonItem7.Text = xmlDoc.GetElementsByTagName("item50").Item(0).Attributes.Item("value").Value
-      ButtonItem9.Text = xmlDoc.GetElementsByTagName("item51").Item(0).Attributes.Item("value").Value
+      RibbonBar2.Text = xmlDoc.GetElementsByTagName("item47").Item(0).Attributes("value").Value
+      ButtonItem5.Text = xmlDoc.GetElementsByTagName("item48").Item(0).Attributes("value").Value
+      ButtonItem17.Text = xmlDoc.GetElementsByTagName("item49").Item(0).Attributes("value").Value
+      ButtonItem7.Text = xmlDoc.GetElementsByTagName("item50").Item(0).Attributes("value").Value
+      ButtonItem9.Text = xmlDoc.GetElementsByTagName("item51").Item(0).Attributes("value").Value
 
-      RibbonBar4.Text = xmlDoc.GetElementsByTagName("item52").Item(0).Attributes.Item("value").Value
-      easyBar.Text = xmlDoc.GetElementsByTagName("item53").Item(0).Attributes.Item("value").Value
+      RibbonBar4.Text = xmlDoc.GetElementsByTagName("item52").Item(0).Attributes("value").Value
+      easyBar.Text = xmlDoc.GetElementsByTagName("item53").Item(0).Attributes("value").Value
       xmlLang = Nothing
       ' The parsed document is kept in xmlLang only after all controls have been updated from it.
       xmlLang = xmlDoc

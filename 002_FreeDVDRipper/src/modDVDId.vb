@@ -14,14 +14,14 @@ Imports System.Text
 Public Class DVDMap
     Private dvdTitles As Collection
     Public UseSubtitles As Boolean
-    Public titleCount As Integer
-    Public isFullMap As Boolean
-    Public SelectedTitle As Integer
+    Public Property titleCount As Integer
+    Public Property isFullMap As Boolean
+    Public Property SelectedTitle As Integer
     Public titlesRead As Integer
     Public DiskTitle As String
     Public DVDId As String
     Public DVDInfo As clsDVDInformation
-    Public MainTitleNum As Integer
+    Public Property MainTitleNum As Integer
 
 
     Public Sub Add(ByRef newTitle As DVDTitle)
@@ -37,7 +37,7 @@ Public Class DVDMap
 
     End Sub
 
-    Default Public Property GetTitle(ByVal titleNumber As Integer) As DVDTitle
+    Default Public Property Item(ByVal titleNumber As Integer) As DVDTitle
         Get
             ' Lookup is by key, not position. With titles 1 to 3 loaded, asking for 5 returns a
             ' blank DVDTitle. If the count passes but no title has that number, Item throws.
@@ -61,12 +61,12 @@ Public Class DVDTitle
     Public Number As Integer
     Public Duration As Double
     Public AudioTracks As Collection
-    Public CropStart As Double
-    Public CropEnd As Double
+    Public Property CropStart As Double
+    Public Property CropEnd As Double
     Public Splitted As Boolean
     Public SplitEvery As Integer
-    Public SelectedLanguage As Integer
-    Public SelectedSubtitle As Integer
+    Public Property SelectedLanguage As Integer
+    Public Property SelectedSubtitle As Integer
     Public SubTitles As Collection
     Public previewPos As Double
 

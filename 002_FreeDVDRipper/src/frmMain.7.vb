@@ -58,7 +58,7 @@ Partial Public Class frmMain
     End Function
 
     Public Function getAppPath() As String
-        Return My.Application.Info.DirectoryPath
+        Return Path.GetDirectoryName(GetType(frmMain).Assembly.Location)
     End Function
 
     Private Sub btnOpenDVD_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOpenDVD.Click

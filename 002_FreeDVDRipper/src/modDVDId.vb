@@ -40,8 +40,8 @@ Public Class DVDMap
     Default Public Property Item(ByVal titleNumber As Integer) As DVDTitle
         Get
             ' Lookup is by key, not position. With titles 1 to 3 loaded, asking for 5 returns a
-            ' blank DVDTitle. If the count passes but no title has that number, Item throws.
-            If dvdTitles.Count >= titleNumber Then
+            ' blank DVDTitle, and so does asking for a title that has not been read.
+            If dvdTitles.Contains(titleNumber.ToString) Then
                 Return dvdTitles.Item(titleNumber.ToString)
             End If
 

@@ -19,6 +19,11 @@ Partial Public Class frmMain
         cboLanguages.SelectedIndex = cboLanguages.Items.IndexOf(My.Settings.languageSelected)
         AddHandler cboLanguages.SelectedIndexChanged, AddressOf cboLanguages_SelectedIndexChanged
 
+        ' The menu marks, blank placeholders for art that is missing.
+        imgMenuItems.Images.Add("dvd", New Bitmap(16, 16))
+        imgMenuItems.Images.Add("ok", New Bitmap(16, 16))
+        ButtonItem10.Enabled = True
+
         swLights.Value = My.Settings.lgth
         updateTheme()
         LoadDrives()

@@ -509,7 +509,7 @@ Partial Public Class frmMain
         End If
 
     End Sub
-    Public Sub UpdateNewLength(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub UpdateNewLength(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fromHour.ValueChanged, fromMinute.ValueChanged, fromSecond.ValueChanged, ToHour.ValueChanged, ToMinute.ValueChanged, ToSecond.ValueChanged
         Dim newF As Double
         Dim newH As Double
         Try

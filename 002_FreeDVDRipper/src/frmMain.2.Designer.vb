@@ -26,6 +26,7 @@ Partial Class frmMain
         '
         Me.cbomp4Codec.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cbomp4Codec.FormattingEnabled = True
+        Me.cbomp4Codec.Items.AddRange(New Object() {"MPEG-4", "H.264"})
         Me.cbomp4Codec.Location = New System.Drawing.Point(164, 59)
         Me.cbomp4Codec.Name = "cbomp4Codec"
         Me.cbomp4Codec.Size = New System.Drawing.Size(80, 21)
@@ -184,6 +185,7 @@ Partial Class frmMain
         '
         Me.cbo3gpAudioCodec.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cbo3gpAudioCodec.FormattingEnabled = True
+        Me.cbo3gpAudioCodec.Items.AddRange(New Object() {"AMR-NB", "AAC"})
         Me.cbo3gpAudioCodec.Location = New System.Drawing.Point(478, 20)
         Me.cbo3gpAudioCodec.Name = "cbo3gpAudioCodec"
         Me.cbo3gpAudioCodec.Size = New System.Drawing.Size(132, 21)
@@ -256,6 +258,7 @@ Partial Class frmMain
         '
         Me.cbo3gpVideoCodec.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cbo3gpVideoCodec.FormattingEnabled = True
+        Me.cbo3gpVideoCodec.Items.AddRange(New Object() {"H.263", "MPEG-4"})
         Me.cbo3gpVideoCodec.Location = New System.Drawing.Point(189, 22)
         Me.cbo3gpVideoCodec.Name = "cbo3gpVideoCodec"
         Me.cbo3gpVideoCodec.Size = New System.Drawing.Size(132, 21)
@@ -601,6 +604,7 @@ Partial Class frmMain
         '
         Me.cboAudioSampleRate.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboAudioSampleRate.FormattingEnabled = True
+        Me.cboAudioSampleRate.Items.AddRange(New Object() {"32000", "44100", "48000"})
         Me.cboAudioSampleRate.Location = New System.Drawing.Point(381, 48)
         Me.cboAudioSampleRate.Name = "cboAudioSampleRate"
         Me.cboAudioSampleRate.Size = New System.Drawing.Size(121, 21)
@@ -619,6 +623,7 @@ Partial Class frmMain
         '
         Me.cboMpegFrameRate.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboMpegFrameRate.FormattingEnabled = True
+        Me.cboMpegFrameRate.Items.AddRange(New Object() {"23.976", "25", "29.97"})
         Me.cboMpegFrameRate.Location = New System.Drawing.Point(381, 21)
         Me.cboMpegFrameRate.Name = "cboMpegFrameRate"
         Me.cboMpegFrameRate.Size = New System.Drawing.Size(121, 21)
@@ -673,6 +678,7 @@ Partial Class frmMain
         '
         Me.cboMpegType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboMpegType.FormattingEnabled = True
+        Me.cboMpegType.Items.AddRange(New Object() {"MPEG-1", "MPEG-2", "MPEG-4 AVI", "MPEG-4 3ivx", "MPEG-4 DivX", "MPEG-4 XviD", "VCD", "SVCD"})
         Me.cboMpegType.Location = New System.Drawing.Point(137, 21)
         Me.cboMpegType.Name = "cboMpegType"
         Me.cboMpegType.Size = New System.Drawing.Size(121, 21)
@@ -887,6 +893,7 @@ Partial Class frmMain
         '
         Me.cbomp3BitRate.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cbomp3BitRate.FormattingEnabled = True
+        Me.cbomp3BitRate.Items.AddRange(New Object() {"64", "96", "128", "160", "192", "256", "320"})
         Me.cbomp3BitRate.Location = New System.Drawing.Point(336, 34)
         Me.cbomp3BitRate.Name = "cbomp3BitRate"
         Me.cbomp3BitRate.Size = New System.Drawing.Size(121, 21)

@@ -171,6 +171,7 @@ Partial Public Class frmMain
             btnSubtitles.SubItems.Add(btn)
         Next
         refreshStartButtonState()
+        btnPreviewPlay.Enabled = True
 
         ' The disc's identifier, then its movie information, which arrives on another thread.
         Try

@@ -22,8 +22,8 @@ Public Class ExpertModeTests
                        grid.EndEdit()
                        Assert.Equal(1, Title(form, 2).SelectedLanguage)
 
-                       ' The subtitle column is hidden at start; chkSubtitles hides and shows it.
-                       form.chkSubtitles.Checked = True
+                       ' chkSubtitles, checked at start, hides the subtitle column.
+                       Assert.True(form.chkSubtitles.Checked)
                        Assert.False(grid.Columns("clmSubtitles").Visible)
                        form.chkSubtitles.Checked = False
                        Assert.True(grid.Columns("clmSubtitles").Visible)
@@ -33,6 +33,8 @@ Public Class ExpertModeTests
                        grid.EndEdit()
                        Assert.Equal(1, Title(form, 3).SelectedSubtitle)
                        Assert.Equal(0, Title(form, 2).SelectedSubtitle)
+                       form.chkSubtitles.Checked = True
+                       Assert.False(grid.Columns("clmSubtitles").Visible)
                    Finally
                        form.btnEasyMode.RaiseClick()
                    End Try

@@ -152,6 +152,9 @@ Public Class OpenDvdTests
                    Dim form = UI.Main
                    OpenWithButton(form, dvd)
                    Dim main = Function() CType(GetPrivate(form, "currentDVD"), FreeDVDRipper.DVDMap)(2)
+                   form.btnMovie.Checked = True
+                   form.btnExtras.Checked = False
+                   form.btnSubtitles.Checked = False
 
                    form.btnSubtitles.RaiseClick()
                    Assert.True(form.btnSubtitles.Checked)

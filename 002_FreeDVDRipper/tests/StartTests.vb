@@ -10,7 +10,7 @@ Public Class StartTests
                    Assert.Equal("Settings", form.Settings.Text)
                    Assert.True(form.RibbonPanel1.Visible)
                    Assert.Contains(form.ButtonItem8, form.ItemContainer3.SubItems)
-                   Assert.Equal("Ready", form.statusBarText.Text)
+                   Assert.Equal("Ready", UI.StartStatus)
 
                    form.Settings.RaiseClick()
                    Assert.True(form.RibbonPanel2.Visible)

@@ -37,6 +37,9 @@ Public Module UI
         If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
+    ''' <summary>The status text of the main window when it opened.</summary>
+    Public StartStatus As String
+
     ''' <summary>The main window as the program makes it: its default instance.</summary>
     Public ReadOnly Property Main As FreeDVDRipper.frmMain
         Get
@@ -44,6 +47,7 @@ Public Module UI
             If Not form.Visible Then
                 form.Show()
                 WaitFor(Function() form.Visible)
+                StartStatus = form.statusBarText.Text
             End If
             Return form
         End Get

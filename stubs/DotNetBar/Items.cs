@@ -72,16 +72,31 @@ namespace DevComponents.DotNetBar
             foreach (BaseItem item in this)
             {
                 if (item.BeginGroup && views.Count > 0)
-                    views.Add(inMenu ? (ToolStripItem)new ToolStripSeparator() : new ToolStripSeparator());
+                    views.Add(item.Separator ?? (item.Separator = new ToolStripSeparator()));
                 views.AddRange(item.Views(inMenu));
             }
             return views;
         }
 
+        /// <summary>
+        /// Makes target hold views in order, moving only what changed: a hosted control that is
+        /// taken out and put back loses its place on the strip.
+        /// </summary>
         internal static void Fill(ToolStripItemCollection target, List<ToolStripItem> views)
         {
-            target.Clear();
-            target.AddRange(views.ToArray());
+            for (int i = target.Count - 1; i >= 0; i--)
+            {
+                if (!views.Contains(target[i]))
+                    target.RemoveAt(i);
+            }
+            for (int i = 0; i < views.Count; i++)
+            {
+                if (i < target.Count && target[i] == views[i])
+                    continue;
+                if (target.Contains(views[i]))
+                    target.Remove(views[i]);
+                target.Insert(i, views[i]);
+            }
         }
     }
 
@@ -99,6 +114,7 @@ namespace DevComponents.DotNetBar
         private Image image;
         private string tooltip;
         internal ToolStripItem View;
+        internal ToolStripSeparator Separator;
         internal SubItemsCollection Container;
 
         public BaseItem()
@@ -407,6 +423,8 @@ namespace DevComponents.DotNetBar
 
         public ComboBoxItem()
         {
+            // Mono's finalizer of a hosted control fails when End stops the program.
+            GC.SuppressFinalize(combo);
             combo.DropDownStyle = ComboBoxStyle.DropDownList;
             combo.SelectedIndexChanged += (s, e) => SelectedIndexChanged?.Invoke(this, e);
         }
@@ -459,6 +477,7 @@ namespace DevComponents.DotNetBar
 
         public ProgressBarItem()
         {
+            GC.SuppressFinalize(bar);
             BackStyle = new ElementStyle();
         }
 

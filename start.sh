@@ -6,7 +6,6 @@
 set -e
 cd "$(dirname "$0")"
 dotnet build FreeDVDRipper.slnx -nologo -v quiet > /dev/null
-chmod +x stubs/dvdid/bin/Debug/net48/dvdid.exe stubs/explorer/bin/Debug/net48/explorer.exe
 port=${WEBAPI_PORT:-8642}
 mono stubs/webapi/bin/Debug/net48/webapi.exe "$port" "${WEBAPI_VERSION:-2.57.0.0}" "$@" &
 webapi=$!

@@ -621,7 +621,7 @@ Partial Public Class frmMain
         Shell("explorer ""http://www.videotool.example/register.html""", AppWinStyle.MinimizedFocus)
     End Sub
 
-    Private Sub ButtonItem8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonItem8.Click
+    Private Sub ButtonItem8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonItem8.Click, ButtonItem14.Click
         End
     End Sub
 

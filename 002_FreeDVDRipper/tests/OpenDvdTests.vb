@@ -97,13 +97,13 @@ Public Class OpenDvdTests
         UI.Run(Sub()
                    Dim form = UI.Main
                    OpenWithButton(form, first)
-                   CType(GetPrivate(form, "RipperJobs"), FreeDVDRipper.RipTaskQueue).Enqueue(New FreeDVDRipper.RipTask())
+                   RipTests.Jobs(form).Enqueue(New FreeDVDRipper.RipTask())
                    OpenWithButton(form, second)
                    Assert.Equal(1, form.titlesBox.Rows.Count)
                    Assert.Equal("1", form.titlesBox.Rows(0).Cells("clmTitle").Value)
                    Assert.Equal({"Audio 1: Italian"}, Names(form.btnMovie.SubItems))
                    Assert.Empty(form.btnSubtitles.SubItems)
-                   Assert.Empty(CType(GetPrivate(form, "RipperJobs"), FreeDVDRipper.RipTaskQueue))
+                   Assert.Empty(RipTests.Jobs(form))
                End Sub)
     End Sub
 
@@ -151,7 +151,7 @@ Public Class OpenDvdTests
         UI.Run(Sub()
                    Dim form = UI.Main
                    OpenWithButton(form, dvd)
-                   Dim main = Function() CType(GetPrivate(form, "currentDVD"), FreeDVDRipper.DVDMap)(2)
+                   Dim main = Function() ExpertModeTests.Title(form, 2)
                    form.btnMovie.Checked = True
                    form.btnExtras.Checked = False
                    form.btnSubtitles.Checked = False

@@ -19,7 +19,7 @@ Public Class RipTests
                             End Sub, answers)
     End Function
 
-    Private Shared Function Jobs(ByVal form As frmMain) As RipTaskQueue
+    Friend Shared Function Jobs(ByVal form As frmMain) As RipTaskQueue
         Return CType(GetPrivate(form, "RipperJobs"), RipTaskQueue)
     End Function
 

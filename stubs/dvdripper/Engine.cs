@@ -246,8 +246,7 @@ namespace dvdripper
         {
             Stop();
             Report("rip", iStartTime, iEndTime, strOutputFile);
-            string prefix = Path.GetFileName(titleSets[title - 1]).Substring(0, 7);
-            long total = Vobs(prefix).Sum(f => new FileInfo(f).Length);
+            long total = Vobs().Sum(f => new FileInfo(f).Length);
             double length = duration > 0 ? duration : 1;
             byteSpan = new[] { (long)(total * Math.Max(iStartTime, 0) / length), (long)(total * Math.Min(iEndTime, length) / length) };
             output = new FileStream(strOutputFile, FileMode.Create);
@@ -255,8 +254,10 @@ namespace dvdripper
             return 0;
         }
 
-        private IEnumerable<string> Vobs(string prefix)
+        /// <summary>The selected title's VOB files: VTS_nn_1.VOB to VTS_nn_9.VOB.</summary>
+        private IEnumerable<string> Vobs()
         {
+            string prefix = Path.GetFileName(titleSets[title - 1]).Substring(0, 7);
             return Directory.GetFiles(Path.GetDirectoryName(titleSets[title - 1]))
                 .Where(f => Regex.IsMatch(Path.GetFileName(f), "^" + prefix + @"[1-9]\.VOB$", RegexOptions.IgnoreCase))
                 .OrderBy(f => f.ToUpperInvariant());
@@ -304,10 +305,9 @@ namespace dvdripper
 
         private void CopySpan()
         {
-            string prefix = Path.GetFileName(titleSets[title - 1]).Substring(0, 7);
             long skip = byteSpan[0];
             long left = byteSpan[1] - byteSpan[0];
-            foreach (string vob in Vobs(prefix))
+            foreach (string vob in Vobs())
             {
                 byte[] data = File.ReadAllBytes(vob);
                 int from = (int)Math.Min(skip, data.Length);

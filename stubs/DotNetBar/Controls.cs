@@ -32,9 +32,27 @@ namespace DevComponents.DotNetBar
     {
     }
 
-    /// <summary>Keeps the style chosen for the application's forms.</summary>
+    /// <summary>Keeps the style chosen for the application's forms; client panels take its colour.</summary>
     public class StyleManager : Component
     {
+        private static eStyle style;
+
+        internal static event EventHandler StyleChanged;
+
+        /// <summary>The client panel's colour in the style: dark grey in the black, light blue in the blue.</summary>
+        internal static Color CanvasColor
+        {
+            get
+            {
+                switch (style)
+                {
+                    case eStyle.Office2010Black: return Color.FromArgb(64, 64, 64);
+                    case eStyle.Windows7Blue: return Color.FromArgb(219, 229, 241);
+                    default: return SystemColors.Control;
+                }
+            }
+        }
+
         public StyleManager()
         {
         }
@@ -44,7 +62,11 @@ namespace DevComponents.DotNetBar
             container.Add(this);
         }
 
-        public eStyle ManagerStyle { get; set; }
+        public eStyle ManagerStyle
+        {
+            get { return style; }
+            set { style = value; StyleChanged?.Invoke(this, EventArgs.Empty); }
+        }
         public Metro.ColorTables.MetroColorGeneratorParameters MetroColorParameters { get; set; }
     }
 
@@ -60,6 +82,7 @@ namespace DevComponents.DotNetBar
             Strip.GripStyle = ToolStripGripStyle.Hidden;
             Strip.Dock = DockStyle.Fill;
             Strip.CanOverflow = false;
+            Strip.Font = Font;
             Controls.Add(Strip);
             BackgroundStyle = new ElementStyle();
             BackgroundMouseOverStyle = new ElementStyle();
@@ -80,6 +103,13 @@ namespace DevComponents.DotNetBar
         internal virtual void OnItemsChanged()
         {
             SubItemsCollection.Fill(Strip.Items, Items.Views(false));
+        }
+
+        /// <summary>Items show in the bar's font, as the forms' other controls do.</summary>
+        protected override void OnFontChanged(EventArgs e)
+        {
+            Strip.Font = Font;
+            base.OnFontChanged(e);
         }
     }
 
@@ -424,8 +454,26 @@ namespace DevComponents.DotNetBar.Controls
 
 namespace DevComponents.DotNetBar.Ribbon
 {
+    /// <summary>A panel in the colour of the style that the StyleManager holds.</summary>
     public class RibbonClientPanel : Panel
     {
+        public RibbonClientPanel()
+        {
+            StyleManager.StyleChanged += ApplyStyle;
+            ApplyStyle(null, EventArgs.Empty);
+        }
+
+        private void ApplyStyle(object sender, EventArgs e)
+        {
+            BackColor = StyleManager.CanvasColor;
+        }
+
+        protected override void Dispose(bool disposing)
+        {
+            StyleManager.StyleChanged -= ApplyStyle;
+            base.Dispose(disposing);
+        }
+
         public Color CanvasColor { get; set; }
         public ElementStyle Style { get; } = new ElementStyle();
         public ElementStyle StyleMouseDown { get; } = new ElementStyle();

@@ -144,7 +144,14 @@ namespace DevComponents.DotNetBar
         public bool Visible
         {
             get { return visible; }
-            set { visible = value; UpdateView(); OnVisibleChanged(); }
+            set
+            {
+                visible = value;
+                UpdateView();
+                // Mono lays out again only items that were shown at the last layout.
+                View?.Owner?.PerformLayout();
+                OnVisibleChanged();
+            }
         }
 
         public bool Enabled

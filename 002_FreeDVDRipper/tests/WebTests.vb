@@ -57,6 +57,13 @@ Public Class WebServices
 End Class
 
 Public Class WebTests
+    Implements IDisposable
+
+    ''' <summary>No web stand-in outlives the test that started it.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        WebServices.Stop()
+    End Sub
+
     <Fact>
     Public Sub MovieInformationShowsWhatTheDiscsIdentifierFetched()
         Dim dvd = OpenDvdTests.ThreeTitles("INFO MOVIE")

@@ -139,6 +139,7 @@ namespace DevComponents.DotNetBar
             title.Dock = DockStyle.Bottom;
             title.TextAlign = ContentAlignment.MiddleCenter;
             title.Height = 16;
+            title.BackColor = SystemColors.Control;
             Controls.Add(title);
             Strip.Dock = DockStyle.Fill;
             Strip.BringToFront();

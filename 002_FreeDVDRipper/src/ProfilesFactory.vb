@@ -13,7 +13,7 @@ Imports System.Xml.Linq
 Public Module ConversionProfiles
     Public WMProfiles As Collection 'Windows Media 9 profiles
 
-    Private rootPath As String = "Z:\PROYECTOS\FreeDVDRipper\FreeDVDRipper\profiles"
+    Private rootPath As String = IO.Path.Combine(My.Application.Info.DirectoryPath, "Profiles")
     Public Sub LoadEasyProfileSettings()
         Dim readerSettings = New XmlDocument()
         Dim xmlProfilesFiles As String() = IO.Directory.GetFiles(rootPath, "*.rpf")

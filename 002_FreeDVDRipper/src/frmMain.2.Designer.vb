@@ -207,7 +207,7 @@ Partial Class frmMain
         Me.n3gpwidth.Name = "n3gpwidth"
         Me.n3gpwidth.Size = New System.Drawing.Size(132, 20)
         Me.n3gpwidth.TabIndex = 53
-        Me.n3gpwidth.Value = New Decimal(New Integer() {144, 0, 0, 0})
+        Me.n3gpwidth.Value = New Decimal(New Integer() {176, 0, 0, 0})
         '
         'Label51
         '
@@ -243,7 +243,7 @@ Partial Class frmMain
         Me.n3gpheight.Name = "n3gpheight"
         Me.n3gpheight.Size = New System.Drawing.Size(132, 20)
         Me.n3gpheight.TabIndex = 49
-        Me.n3gpheight.Value = New Decimal(New Integer() {176, 0, 0, 0})
+        Me.n3gpheight.Value = New Decimal(New Integer() {144, 0, 0, 0})
         '
         'Label57
         '

@@ -499,8 +499,8 @@ Partial Public Class frmMain
 
       Case "WEB"
 
-        mp4VideoBitRate.Value = 300000
-        mp4AudioBitRate.Value = 1000000
+        mp4VideoBitRate.Value = 1000000
+        mp4AudioBitRate.Value = 300000
         mp4FrameRate.Value = 25
         cbomp4Codec.SelectedIndex = 1
         mp4Width.Value = 640

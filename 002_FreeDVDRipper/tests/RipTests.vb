@@ -191,6 +191,10 @@ Public Class RipTests
                        Assert.Equal(720D, form.mp4Width.Value)
                        Assert.Equal("Windows Media Video 9 720x480 Higher Quality 2.5Mbps", form.cboWMV9.Text)
                        Assert.Equal("80% Quality Download (VBR)", form.cborm.Text)
+                       form.btnQtyWeb.RaiseClick()
+                       Assert.Equal(1000000D, form.mp4VideoBitRate.Value)
+                       Assert.Equal(300000D, form.mp4AudioBitRate.Value)
+                       form.btnQtyHigh.RaiseClick()
 
                        ' A mode switch brings the checked preset back.
                        form.mp4Width.Value = 100

@@ -11,6 +11,9 @@ Public Class StartTests
                    Assert.True(form.RibbonPanel1.Visible)
                    Assert.Contains(form.ButtonItem8, form.ItemContainer3.SubItems)
                    Assert.Equal("Ready", UI.StartStatus)
+                   ' The easy and conversion profiles are read from the program's own folder.
+                   FreeDVDRipper.ConversionProfiles.LoadEasyProfileSettings()
+                   FreeDVDRipper.ConversionProfiles.LoadConversionProfiles()
 
                    form.Settings.RaiseClick()
                    Assert.True(form.RibbonPanel2.Visible)

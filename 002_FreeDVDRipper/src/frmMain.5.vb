@@ -460,9 +460,9 @@ Partial Public Class frmMain
         Dim t2 As Double
 
         t2 = currentDVD.Item(CInt(t1)).CropStart + currentDVD.Item(CInt(t1)).CropEnd
-        ' Splitting happens only when the chunk length is below CropStart + CropEnd. Otherwise the
-        ' whole cropped range becomes a single job.
-        If m_n_chunk < t2 Then
+        ' Splitting happens only when the chunk length is above 0 and below CropStart + CropEnd.
+        ' Otherwise the whole cropped range becomes a single job.
+        If m_n_chunk > 0 And m_n_chunk < t2 Then
             For I As Double = currentDVD.Item(CInt(t1)).CropStart To currentDVD.Item(CInt(t1)).CropEnd Step m_n_chunk
                 If (I + m_n_chunk - 1) >= currentDVD.Item(CInt(t1)).CropEnd Then
                     m_cp_end = currentDVD.Item(CInt(t1)).CropEnd
@@ -514,9 +514,10 @@ Partial Public Class frmMain
 
         ElseIf Me.btnExpertMode.Checked Then
             Dim bInclude As Boolean
-            ' Row i stands for title i + 1, so grid rows must follow title order. An empty include
-            ' cell counts as not included.
+            ' Row i stands for the title in its clmTitle cell, as only the main title may be shown.
+            ' An empty include cell counts as not included.
             For i = 0 To Me.titlesBox.RowCount - 1
+                Dim tNum As Integer = Val(Me.titlesBox.Rows(i).Cells("clmTitle").Value)
                 If Not Me.titlesBox.Rows(i).Cells("clmInclude").Value Is Nothing Then
                     bInclude = CType(Me.titlesBox.Rows(i).Cells("clmInclude").Value, Boolean)
                 Else
@@ -526,10 +527,10 @@ Partial Public Class frmMain
                 If bInclude Then
                     ' Expert mode uses each title's own split settings. Easy mode uses
                     ' cboChunkSize for all titles.
-                    If currentDVD.Item(i + 1).Splitted Then
-                        CreateSplittedTask(i + 1, currentDVD.Item(i + 1).SplitEvery)
+                    If currentDVD.Item(tNum).Splitted Then
+                        CreateSplittedTask(tNum, currentDVD.Item(tNum).SplitEvery)
                     Else
-                        AddJob(i + 1, currentDVD.Item(i + 1).CropStart(), currentDVD.Item(i + 1).CropEnd())
+                        AddJob(tNum, currentDVD.Item(tNum).CropStart(), currentDVD.Item(tNum).CropEnd())
                     End If
                 End If
             Next

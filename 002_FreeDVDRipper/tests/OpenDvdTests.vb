@@ -136,6 +136,9 @@ Public Class OpenDvdTests
                    Try
                        Assert.Equal(1, form.titlesBox.Rows.Count)
                        Assert.True(form.btnLoadAllTitles.Visible)
+                       ' The row of the main title makes its job.
+                       form.CreateTasks()
+                       Assert.Equal(2, RipTests.Jobs(form).Dequeue().numTitle)
                        form.btnLoadAllTitles.RaiseClick()
                        Assert.Equal(3, form.titlesBox.Rows.Count)
                        Assert.False(form.btnLoadAllTitles.Visible)

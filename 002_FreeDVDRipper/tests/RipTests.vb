@@ -110,6 +110,10 @@ Public Class RipTests
                        StartAndWait(form, DialogResult.No)
                        Assert.Equal(1790, New FileInfo(Path.Combine(outDir, "EXPERT_Title_3_[2].mpg")).Length)
                        Assert.Equal(900, New FileInfo(Path.Combine(outDir, "EXPERT_Title_3_[3].mpg")).Length)
+                       ' A split every 0 minutes rips the span whole.
+                       third.SplitEvery = 0
+                       StartAndWait(form, DialogResult.No)
+                       Assert.Equal(2700, New FileInfo(Path.Combine(outDir, "EXPERT_Title_3_[4].mpg")).Length)
                        Assert.Equal(-1, form.DVDR.SubTitle)
                    Finally
                        form.chkSubtitles.Checked = True

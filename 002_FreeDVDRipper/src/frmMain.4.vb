@@ -111,6 +111,7 @@ Partial Public Class frmMain
 
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Invalid DVD path", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -260,7 +261,7 @@ Partial Public Class frmMain
         Try
             Call runPreview(currentDVD.SelectedTitle)
         Catch ex As Exception
-
+            btnPreviewPlay.Enabled = True
         End Try
     End Sub
 
@@ -552,10 +553,11 @@ Partial Public Class frmMain
                 currentDVD(TitleSelectedForCrop).CropEnd = TitleNewEnd
                 currentDVD(TitleSelectedForCrop).CropStart = TitleNewStart
                 If chkSplit.Checked Then
-                    currentDVD(TitleSelectedForCrop).Splitted = chkSplit.Checked
-                    ' Non-numeric chunk text throws here. The catch then leaves the tab open, with
-                    ' the new start and end already stored but the split setting unchanged.
+                    ' Non-numeric chunk text throws here. The catch then shows the error and leaves
+                    ' the tab open, with the new start and end already stored but the split setting
+                    ' unchanged.
                     currentDVD(TitleSelectedForCrop).SplitEvery = Convert.ToInt32(txtChunkSize.Text.ToString)
+                    currentDVD(TitleSelectedForCrop).Splitted = chkSplit.Checked
                 Else
                     currentDVD(TitleSelectedForCrop).Splitted = False
                 End If
@@ -572,7 +574,7 @@ Partial Public Class frmMain
                 tabExpermode.SelectedTab = tabTitles
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Set crop", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 

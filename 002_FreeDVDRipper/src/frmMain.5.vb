@@ -49,6 +49,7 @@ Partial Public Class frmMain
             If TypeOf (e.Control) Is DataGridViewComboBoxEditingControl Then
                 Dim CBO As DataGridViewComboBoxEditingControl
                 CBO = e.Control
+                RemoveHandler CBO.SelectedValueChanged, AddressOf ComBoxBoxValueChanged
                 AddHandler CBO.SelectedValueChanged, AddressOf ComBoxBoxValueChanged
             End If
         Catch ex As Exception
@@ -118,7 +119,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub RipTitle(ByRef job As RipTask)
+    Private Function RipTitle(ByRef job As RipTask) As Boolean
         Dim myOutputDir, myFileName As String
 
         ' Any preview or earlier rip is stopped before the control is reconfigured.
@@ -135,8 +136,10 @@ Partial Public Class frmMain
                 Try
                     My.Computer.FileSystem.CreateDirectory(myOutputDir)
                 Catch ex As Exception
-                    ' If the folder cannot be created, no rip is started and no status is changed.
-                    Exit Sub
+                    ' If the folder cannot be created, no rip is started, no status is changed and
+                    ' the caller gets False.
+                    MessageBox.Show(ex.Message, "Save to", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Function
 
                 End Try
             End If
@@ -348,8 +351,8 @@ Partial Public Class frmMain
             statusBarText.Text = String.Format(getLangString("item55"), job.numTitle)
 
         End With
-
-    End Sub
+        Return True
+    End Function
 
     ''' <summary>
     ''' The queue is not cleared here. The remaining jobs are offered again on the next Start.
@@ -563,8 +566,7 @@ Partial Public Class frmMain
 
             Dim Task = RipperJobs.Dequeue()
 
-            RipTitle(Task)
-            Return True
+            Return RipTitle(Task)
         Else
             ' The queue is empty. The caller gets False so the buttons go back to idle.
             If (MessageBox.Show(getLangString("item42"), "Done", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes) Then
@@ -596,7 +598,7 @@ Partial Public Class frmMain
             End Select
             MyBase.WndProc(m)
         Catch ex As Exception
-
+            Application.OnThreadException(ex)
         End Try
 
     End Sub

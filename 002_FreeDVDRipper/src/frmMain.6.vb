@@ -169,7 +169,8 @@ Partial Public Class frmMain
 
     currVersion = My.Application.Info.Version
 
-    vUpdate = MyWebClient.DownloadString(String.Format("http://www.product-site.example/API/update.php?version={0}.{1}.{2}.{3}", currVersion.Major, currVersion.Minor, currVersion.Revision, currVersion.Build, currVersion.Revision))
+    vUpdate = MyWebClient.DownloadString(String.Format("http://www.product-site.example/API/update.php?version={0}.{1}.{2}.{3}", currVersion.Major, currVersion.Minor, currVersion.Build, currVersion.Revision))
+    If Err.Number <> 0 And NoSilent Then MessageBox.Show(Err.Description, "No updates", MessageBoxButtons.OK, MessageBoxIcon.Error)
     downloadPath = GetQueryStringVar(vUpdate, " current")
 
     ' Len returns 0 for an empty or missing reply, which converts to False and skips the whole
@@ -399,7 +400,6 @@ Partial Public Class frmMain
 
         chkUseWMV9.Checked = True
         cboWMV9.SelectedIndex = cboWMV9.FindString("Windows Media Video 9 Good Quality for Local Playback 2Mbps")
-        cboWMV9.SelectedIndex = cboWMV9.FindString("Windows Media Video 9 720x480 Higher Quality 2.5Mbps")
 
         cborm.SelectedIndex = cborm.FindString("70% Quality Download (VBR)")
 
@@ -535,8 +535,8 @@ Partial Public Class frmMain
         txtaviframerate.Value = 25
         cbo3gpAudioCodec.SelectedIndex = 0
         cbo3gpVideoCodec.SelectedIndex = 0
-        n3gpheight.Value = 176
-        n3gpwidth.Value = 144
+        n3gpheight.Value = 144
+        n3gpwidth.Value = 176
         n3gpAudioSampleRate.Value = 32000
         n3gpvideobitrate.Value = 190000
     End Select

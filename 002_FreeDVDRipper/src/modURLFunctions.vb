@@ -14,9 +14,8 @@ Module modURLFunctions
         Dim qParts() As String
 
         GetQueryStringVar = vbNullString
-        ' With no "?" in sURL, IndexOf returns -1, so Substring(0) keeps the whole string and
-        ' parses it as the query.
-        If sURL.IndexOf("?") <> 0 Then
+        ' With no "?" in sURL, the whole string is parsed as the query.
+        If sURL.IndexOf("?") >= 0 Then
             sURL = sURL.Substring(sURL.IndexOf("?") + 1)
         End If
         ' Force the varname to lowercase
@@ -29,7 +28,7 @@ Module modURLFunctions
         ' lower-cased.
         For i = 0 To CLng(qVars.GetLength(0) - 1)
             ' Split the name/value pairs
-            qParts = qVars(CInt(i)).Split("="c)
+            qParts = qVars(CInt(i)).Split(New Char() {"="c}, 2)
             ' Make sure we've got a valid array here.
             If qParts.GetLength(0) > 1 Then
                 ' Convert the 'name' piece to lowercase to avoid problems 
@@ -56,9 +55,9 @@ Module modURLFunctions
             If LCase$(Left$(lines(x), Len(HeaderName))) = LCase$(HeaderName) Then
                 If InStr(lines(x), ":") > 0 Then
 
-                    ' The value starts two characters after the first ": ", so "Content-Length:
-                    ' 42" gives "42".
-                    GetHeader = Mid$(lines(x), InStr(lines(x), ": ") + 2)
+                    ' The value is what follows the first ":", trimmed, so "Content-Length: 42"
+                    ' gives "42".
+                    GetHeader = Trim$(Mid$(lines(x), InStr(lines(x), ":") + 1))
                     Exit Function
                 End If
             End If

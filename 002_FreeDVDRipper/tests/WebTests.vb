@@ -129,10 +129,10 @@ Public Class WebTests
                    asked = UI.Answering(Sub() form.ButtonItem4.RaiseClick(), DialogResult.OK)
                    Assert.Equal({form.getLangString("item44")}, asked)
 
-                   ' With no answer nothing changes.
+                   ' With no answer the failure is shown.
                    WebServices.Stop()
                    asked = UI.Answering(Sub() form.ButtonItem4.RaiseClick(), DialogResult.OK)
-                   Assert.Empty(asked)
+                   Assert.Single(asked)
                    Assert.True(form.ButtonItem4.Enabled)
                End Sub)
     End Sub

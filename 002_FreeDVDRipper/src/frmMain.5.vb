@@ -139,7 +139,7 @@ Partial Public Class frmMain
                     ' If the folder cannot be created, no rip is started, no status is changed and
                     ' the caller gets False.
                     MessageBox.Show(ex.Message, "Save to", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                    Exit Function
+                    Return False
 
                 End Try
             End If

@@ -47,6 +47,8 @@ Public Module UI
             If Not form.Visible Then
                 form.Show()
                 WaitFor(Function() form.Visible)
+                ' The silent update check of the start runs now, not inside a later test's dialog.
+                WaitFor(Function() Not form.tmrCheckUpdates.Enabled)
                 StartStatus = form.statusBarText.Text
             End If
             Return form

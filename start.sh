@@ -14,7 +14,7 @@ export http_proxy=http://127.0.0.1:$port
 export PATH="$PWD/stubs/dvdid/bin/Debug/net48:$PWD/stubs/explorer/bin/Debug/net48:$PATH"
 export MONO_IOMAP=all
 export FONTCONFIG_FILE="$PWD/fonts.conf"
-app=002_FreeDVDRipper/src/bin/Debug/net48/FreeDVDRipper.exe
+app=FreeDVDRipper/src/bin/Debug/net48/FreeDVDRipper.exe
 if [ -n "$DISPLAY" ]; then
     mono "$app"
 else

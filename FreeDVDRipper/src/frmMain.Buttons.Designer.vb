@@ -9,7 +9,7 @@ Partial Class frmMain
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart4()
+    Private Sub InitializeButtons()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmMain))
         '
         'SuperTabControlPanel14

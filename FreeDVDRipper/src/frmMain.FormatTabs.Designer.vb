@@ -2,7 +2,7 @@ Partial Class frmMain
     Inherits DevComponents.DotNetBar.Office2007RibbonForm
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart3()
+    Private Sub InitializeFormatTabs()
         '
         'mp4Width
         '

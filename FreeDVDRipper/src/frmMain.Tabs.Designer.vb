@@ -5,7 +5,7 @@ Partial Public Class frmMain
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart2()
+    Private Sub InitializeTabs()
         Me.TableLayoutPanel1.Controls.Add(Me.btnPreviewPlay, 0, 0)
         Me.TableLayoutPanel1.Controls.Add(Me.btnPreviewStop, 1, 0)
         Me.TableLayoutPanel1.Location = New System.Drawing.Point(563, 232)

@@ -109,16 +109,16 @@ Partial Class frmMain
         Me.cboChunkSize.TabIndex = 52
         Me.cboChunkSize.Value = New Decimal(New Integer() {10, 0, 0, 0})
         '
-        'Label1
+        'lblMinutes
         '
-        Me.Label1.AutoSize = True
-        Me.Label1.BackColor = System.Drawing.Color.Transparent
-        Me.Label1.ForeColor = System.Drawing.Color.White
-        Me.Label1.Location = New System.Drawing.Point(174, 189)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(43, 13)
-        Me.Label1.TabIndex = 53
-        Me.Label1.Text = "minutes"
+        Me.lblMinutes.AutoSize = True
+        Me.lblMinutes.BackColor = System.Drawing.Color.Transparent
+        Me.lblMinutes.ForeColor = System.Drawing.Color.White
+        Me.lblMinutes.Location = New System.Drawing.Point(174, 189)
+        Me.lblMinutes.Name = "lblMinutes"
+        Me.lblMinutes.Size = New System.Drawing.Size(43, 13)
+        Me.lblMinutes.TabIndex = 53
+        Me.lblMinutes.Text = "minutes"
         '
         'imgMenuItems
         '
@@ -348,16 +348,16 @@ Partial Class frmMain
         Me.btnQtyWeb.SubItemsExpandWidth = 14
         Me.btnQtyWeb.Text = "Web"
         '
-        'ButtonItem15
+        'btnIpodTouch
         '
-        Me.ButtonItem15.AutoCheckOnClick = True
-        Me.ButtonItem15.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
-        Me.ButtonItem15.Image = My.Resources.Resources.Ipod
-        Me.ButtonItem15.ImagePosition = DevComponents.DotNetBar.eImagePosition.Top
-        Me.ButtonItem15.Name = "ButtonItem15"
-        Me.ButtonItem15.OptionGroup = "gpFormato"
-        Me.ButtonItem15.SubItemsExpandWidth = 14
-        Me.ButtonItem15.Text = "Ipod Touch"
+        Me.btnIpodTouch.AutoCheckOnClick = True
+        Me.btnIpodTouch.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
+        Me.btnIpodTouch.Image = My.Resources.Resources.Ipod
+        Me.btnIpodTouch.ImagePosition = DevComponents.DotNetBar.eImagePosition.Top
+        Me.btnIpodTouch.Name = "btnIpodTouch"
+        Me.btnIpodTouch.OptionGroup = "gpFormato"
+        Me.btnIpodTouch.SubItemsExpandWidth = 14
+        Me.btnIpodTouch.Text = "Ipod Touch"
         '
         'ButtonItem20
         '
@@ -522,66 +522,66 @@ Partial Class frmMain
         Me.btnPreviewStop.TabIndex = 31
         Me.btnPreviewStop.Text = "Stop"
         '
-        'ButtonItem5
+        'btnDonate
         '
-        Me.ButtonItem5.Image = My.Resources.Resources.favorites
-        Me.ButtonItem5.ImagePosition = DevComponents.DotNetBar.eImagePosition.Top
-        Me.ButtonItem5.Name = "ButtonItem5"
-        Me.ButtonItem5.SubItemsExpandWidth = 14
-        Me.ButtonItem5.Text = "Make a donation"
+        Me.btnDonate.Image = My.Resources.Resources.favorites
+        Me.btnDonate.ImagePosition = DevComponents.DotNetBar.eImagePosition.Top
+        Me.btnDonate.Name = "btnDonate"
+        Me.btnDonate.SubItemsExpandWidth = 14
+        Me.btnDonate.Text = "Make a donation"
         '
-        'ButtonItem17
+        'btnRegister
         '
-        Me.ButtonItem17.Image = My.Resources.Resources.user
-        Me.ButtonItem17.ImagePosition = DevComponents.DotNetBar.eImagePosition.Top
-        Me.ButtonItem17.Name = "ButtonItem17"
-        Me.ButtonItem17.SubItemsExpandWidth = 14
-        Me.ButtonItem17.Text = "Register"
-        Me.ButtonItem17.Visible = False
+        Me.btnRegister.Image = My.Resources.Resources.user
+        Me.btnRegister.ImagePosition = DevComponents.DotNetBar.eImagePosition.Top
+        Me.btnRegister.Name = "btnRegister"
+        Me.btnRegister.SubItemsExpandWidth = 14
+        Me.btnRegister.Text = "Register"
+        Me.btnRegister.Visible = False
         '
-        'ButtonItem7
+        'btnHelp
         '
-        Me.ButtonItem7.Image = My.Resources.Resources.question
-        Me.ButtonItem7.ImagePosition = DevComponents.DotNetBar.eImagePosition.Top
-        Me.ButtonItem7.Name = "ButtonItem7"
-        Me.ButtonItem7.SubItemsExpandWidth = 14
-        Me.ButtonItem7.Text = "Help"
+        Me.btnHelp.Image = My.Resources.Resources.question
+        Me.btnHelp.ImagePosition = DevComponents.DotNetBar.eImagePosition.Top
+        Me.btnHelp.Name = "btnHelp"
+        Me.btnHelp.SubItemsExpandWidth = 14
+        Me.btnHelp.Text = "Help"
         '
-        'ButtonItem9
+        'btnShare
         '
-        Me.ButtonItem9.Image = My.Resources.Resources.message
-        Me.ButtonItem9.ImagePosition = DevComponents.DotNetBar.eImagePosition.Top
-        Me.ButtonItem9.Name = "ButtonItem9"
-        Me.ButtonItem9.SubItemsExpandWidth = 14
-        Me.ButtonItem9.Text = "Share"
+        Me.btnShare.Image = My.Resources.Resources.message
+        Me.btnShare.ImagePosition = DevComponents.DotNetBar.eImagePosition.Top
+        Me.btnShare.Name = "btnShare"
+        Me.btnShare.SubItemsExpandWidth = 14
+        Me.btnShare.Text = "Share"
         '
-        'ButtonItem3
+        'btnWebSite
         '
-        Me.ButtonItem3.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
-        Me.ButtonItem3.Image = My.Resources.Resources.mail
-        Me.ButtonItem3.ImagePosition = DevComponents.DotNetBar.eImagePosition.Top
-        Me.ButtonItem3.Name = "ButtonItem3"
-        Me.ButtonItem3.SubItemsExpandWidth = 14
-        Me.ButtonItem3.Text = "Visit Web Site"
+        Me.btnWebSite.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
+        Me.btnWebSite.Image = My.Resources.Resources.mail
+        Me.btnWebSite.ImagePosition = DevComponents.DotNetBar.eImagePosition.Top
+        Me.btnWebSite.Name = "btnWebSite"
+        Me.btnWebSite.SubItemsExpandWidth = 14
+        Me.btnWebSite.Text = "Visit Web Site"
         '
-        'ButtonItem4
+        'btnCheckUpdates
         '
-        Me.ButtonItem4.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
-        Me.ButtonItem4.Image = My.Resources.Resources.wizard
-        Me.ButtonItem4.ImagePosition = DevComponents.DotNetBar.eImagePosition.Top
-        Me.ButtonItem4.Name = "ButtonItem4"
-        Me.ButtonItem4.SubItemsExpandWidth = 14
-        Me.ButtonItem4.Text = "Check for Updates"
+        Me.btnCheckUpdates.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
+        Me.btnCheckUpdates.Image = My.Resources.Resources.wizard
+        Me.btnCheckUpdates.ImagePosition = DevComponents.DotNetBar.eImagePosition.Top
+        Me.btnCheckUpdates.Name = "btnCheckUpdates"
+        Me.btnCheckUpdates.SubItemsExpandWidth = 14
+        Me.btnCheckUpdates.Text = "Check for Updates"
         '
-        'ButtonItem10
+        'btnMovieInfo
         '
-        Me.ButtonItem10.Enabled = False
-        Me.ButtonItem10.Image = My.Resources.Resources.favorites
-        Me.ButtonItem10.ImagePaddingVertical = 14
-        Me.ButtonItem10.ImagePosition = DevComponents.DotNetBar.eImagePosition.Top
-        Me.ButtonItem10.Name = "ButtonItem10"
-        Me.ButtonItem10.SubItemsExpandWidth = 14
-        Me.ButtonItem10.Text = "Show"
+        Me.btnMovieInfo.Enabled = False
+        Me.btnMovieInfo.Image = My.Resources.Resources.favorites
+        Me.btnMovieInfo.ImagePaddingVertical = 14
+        Me.btnMovieInfo.ImagePosition = DevComponents.DotNetBar.eImagePosition.Top
+        Me.btnMovieInfo.Name = "btnMovieInfo"
+        Me.btnMovieInfo.SubItemsExpandWidth = 14
+        Me.btnMovieInfo.Text = "Show"
         '
         'btnStart
         '
@@ -665,8 +665,8 @@ Partial Class frmMain
         Me.TableLayoutPanel1.ResumeLayout(False)
         Me.backPanel.ResumeLayout(False)
         Me.backPanel.PerformLayout()
-        CType(Me.tabExpermode, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.tabExpermode.ResumeLayout(False)
+        CType(Me.tabExpertMode, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.tabExpertMode.ResumeLayout(False)
         Me.SuperTabControlPanel1.ResumeLayout(False)
         Me.SuperTabControlPanel3.ResumeLayout(False)
         Me.SuperTabControlPanel3.PerformLayout()

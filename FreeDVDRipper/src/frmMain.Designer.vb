@@ -3,9 +3,9 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' Holds only ItemContainer5. That container is 120 px wide with a 96 px minimum and contains
-    ''' ButtonItem10.
+    ''' btnMovieInfo.
     ''' </summary>
-    Friend WithEvents RibbonBar5 As DevComponents.DotNetBar.RibbonBar
+    Friend WithEvents rbnMovieInfo As DevComponents.DotNetBar.RibbonBar
     Friend WithEvents ItemContainer5 As DevComponents.DotNetBar.ItemContainer
     Friend WithEvents lblLanguage As DevComponents.DotNetBar.LabelItem
     ''' <summary>
@@ -49,9 +49,9 @@ Partial Public Class frmMain
     Friend WithEvents ButtonItem25 As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents ButtonItem19 As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents ButtonItem27 As DevComponents.DotNetBar.ButtonItem
-    Friend WithEvents ButtonItem7 As DevComponents.DotNetBar.ButtonItem
-    Friend WithEvents ButtonItem9 As DevComponents.DotNetBar.ButtonItem
-    Friend WithEvents ButtonItem10 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnHelp As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnShare As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnMovieInfo As DevComponents.DotNetBar.ButtonItem
     ''' <summary>
     ''' Also registered in the components container, like tmrPushQueue.
     ''' </summary>
@@ -68,7 +68,7 @@ Partial Public Class frmMain
         Me.StyleManager1 = New DevComponents.DotNetBar.StyleManager(Me.components)
         Me.Main = New DevComponents.DotNetBar.RibbonControl()
         Me.RibbonPanel1 = New DevComponents.DotNetBar.RibbonPanel()
-        Me.RibbonBar5 = New DevComponents.DotNetBar.RibbonBar()
+        Me.rbnMovieInfo = New DevComponents.DotNetBar.RibbonBar()
         Me.ItemContainer5 = New DevComponents.DotNetBar.ItemContainer()
         Me.rbnCopy = New DevComponents.DotNetBar.RibbonBar()
         Me.rbnCopyMode = New DevComponents.DotNetBar.RibbonBar()
@@ -76,8 +76,8 @@ Partial Public Class frmMain
         Me.btnPreview = New DevComponents.DotNetBar.SwitchButtonItem()
         Me.rbnSource = New DevComponents.DotNetBar.RibbonBar()
         Me.RibbonPanel2 = New DevComponents.DotNetBar.RibbonPanel()
-        Me.RibbonBar4 = New DevComponents.DotNetBar.RibbonBar()
-        Me.RibbonBar2 = New DevComponents.DotNetBar.RibbonBar()
+        Me.rbnSupport = New DevComponents.DotNetBar.RibbonBar()
+        Me.rbnLights = New DevComponents.DotNetBar.RibbonBar()
         Me.swLights = New DevComponents.DotNetBar.SwitchButtonItem()
         Me.RibbonBar3 = New DevComponents.DotNetBar.RibbonBar()
         Me.Office2007StartButton1 = New DevComponents.DotNetBar.Office2007StartButton()
@@ -87,10 +87,10 @@ Partial Public Class frmMain
         Me.ButtonItem6 = New DevComponents.DotNetBar.ButtonItem()
         Me.lblLanguage = New DevComponents.DotNetBar.LabelItem()
         Me.cboLanguages = New DevComponents.DotNetBar.ComboBoxItem()
-        Me.ButtonItem8 = New DevComponents.DotNetBar.ButtonItem()
+        Me.btnExit = New DevComponents.DotNetBar.ButtonItem()
         Me.ItemContainer4 = New DevComponents.DotNetBar.ItemContainer()
-        Me.ButtonItem14 = New DevComponents.DotNetBar.ButtonItem()
-        Me.RibbonTabItem1 = New DevComponents.DotNetBar.RibbonTabItem()
+        Me.btnExitFooter = New DevComponents.DotNetBar.ButtonItem()
+        Me.tabHome = New DevComponents.DotNetBar.RibbonTabItem()
         Me.Settings = New DevComponents.DotNetBar.RibbonTabItem()
         Me.ButtonItem2 = New DevComponents.DotNetBar.ButtonItem()
         Me.QatCustomizeItem2 = New DevComponents.DotNetBar.QatCustomizeItem()
@@ -110,12 +110,12 @@ Partial Public Class frmMain
         Me.clmInclude = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
         Me.easyBar = New DevComponents.DotNetBar.RibbonBar()
-        Me.LabelX1 = New DevComponents.DotNetBar.LabelX()
+        Me.lblIncludeItems = New DevComponents.DotNetBar.LabelX()
         Me.backPanel = New DevComponents.DotNetBar.Ribbon.RibbonClientPanel()
         Me.lblTitleNum = New System.Windows.Forms.Label()
         Me.lblSlash = New System.Windows.Forms.Label()
         Me.lblTotalDuration = New System.Windows.Forms.Label()
-        Me.tabExpermode = New DevComponents.DotNetBar.SuperTabControl()
+        Me.tabExpertMode = New DevComponents.DotNetBar.SuperTabControl()
         Me.SuperTabControlPanel1 = New DevComponents.DotNetBar.SuperTabControlPanel()
         Me.tabTitles = New DevComponents.DotNetBar.SuperTabItem()
         Me.SuperTabControlPanel3 = New DevComponents.DotNetBar.SuperTabControlPanel()
@@ -159,7 +159,7 @@ Partial Public Class frmMain
         Me.rbnOutputFormats = New DevComponents.DotNetBar.RibbonBar()
         Me.tabOutFormat = New DevComponents.DotNetBar.SuperTabItem()
         Me.SuperTabControlPanel5 = New DevComponents.DotNetBar.SuperTabControlPanel()
-        Me.RibbonBar1 = New DevComponents.DotNetBar.RibbonBar()
+        Me.rbnOutputQuality = New DevComponents.DotNetBar.RibbonBar()
         Me.tabEasyOutQuality = New DevComponents.DotNetBar.SuperTabItem()
         Me.SuperTabControlPanel7 = New DevComponents.DotNetBar.SuperTabControlPanel()
         Me.txtMP4Album = New System.Windows.Forms.TextBox()
@@ -283,7 +283,7 @@ Partial Public Class frmMain
         Me.tabAdvWAV = New DevComponents.DotNetBar.SuperTabItem()
         Me.chkSplitChunks = New System.Windows.Forms.CheckBox()
         Me.cboChunkSize = New System.Windows.Forms.NumericUpDown()
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.lblMinutes = New System.Windows.Forms.Label()
         Me.imgMenuItems = New System.Windows.Forms.ImageList(Me.components)
         Me.tmrPushQueue = New System.Windows.Forms.Timer(Me.components)
         Me.DataGridViewLabelXColumn1 = New DevComponents.DotNetBar.Controls.DataGridViewLabelXColumn()
@@ -305,7 +305,7 @@ Partial Public Class frmMain
         Me.btnQtyStd = New DevComponents.DotNetBar.ButtonItem()
         Me.btnQtyPortable = New DevComponents.DotNetBar.ButtonItem()
         Me.btnQtyWeb = New DevComponents.DotNetBar.ButtonItem()
-        Me.ButtonItem15 = New DevComponents.DotNetBar.ButtonItem()
+        Me.btnIpodTouch = New DevComponents.DotNetBar.ButtonItem()
         Me.ButtonItem20 = New DevComponents.DotNetBar.ButtonItem()
         Me.ButtonItem21 = New DevComponents.DotNetBar.ButtonItem()
         Me.ButtonItem22 = New DevComponents.DotNetBar.ButtonItem()
@@ -320,13 +320,13 @@ Partial Public Class frmMain
         Me.btnSubtitles = New DevComponents.DotNetBar.ButtonItem()
         Me.btnPreviewPlay = New DevComponents.DotNetBar.ButtonX()
         Me.btnPreviewStop = New DevComponents.DotNetBar.ButtonX()
-        Me.ButtonItem5 = New DevComponents.DotNetBar.ButtonItem()
-        Me.ButtonItem17 = New DevComponents.DotNetBar.ButtonItem()
-        Me.ButtonItem7 = New DevComponents.DotNetBar.ButtonItem()
-        Me.ButtonItem9 = New DevComponents.DotNetBar.ButtonItem()
-        Me.ButtonItem3 = New DevComponents.DotNetBar.ButtonItem()
-        Me.ButtonItem4 = New DevComponents.DotNetBar.ButtonItem()
-        Me.ButtonItem10 = New DevComponents.DotNetBar.ButtonItem()
+        Me.btnDonate = New DevComponents.DotNetBar.ButtonItem()
+        Me.btnRegister = New DevComponents.DotNetBar.ButtonItem()
+        Me.btnHelp = New DevComponents.DotNetBar.ButtonItem()
+        Me.btnShare = New DevComponents.DotNetBar.ButtonItem()
+        Me.btnWebSite = New DevComponents.DotNetBar.ButtonItem()
+        Me.btnCheckUpdates = New DevComponents.DotNetBar.ButtonItem()
+        Me.btnMovieInfo = New DevComponents.DotNetBar.ButtonItem()
         Me.btnStart = New DevComponents.DotNetBar.ButtonItem()
         Me.btnCancelRip = New DevComponents.DotNetBar.ButtonItem()
         Me.btnEasyMode = New DevComponents.DotNetBar.ButtonItem()
@@ -341,8 +341,8 @@ Partial Public Class frmMain
         CType(Me.titlesBox, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.TableLayoutPanel1.SuspendLayout()
         Me.backPanel.SuspendLayout()
-        CType(Me.tabExpermode, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.tabExpermode.SuspendLayout()
+        CType(Me.tabExpertMode, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.tabExpertMode.SuspendLayout()
         Me.SuperTabControlPanel1.SuspendLayout()
         Me.SuperTabControlPanel3.SuspendLayout()
         Me.GrpTo.SuspendLayout()
@@ -427,7 +427,7 @@ Partial Public Class frmMain
         Me.Main.Controls.Add(Me.RibbonPanel1)
         Me.Main.Controls.Add(Me.RibbonPanel2)
         Me.Main.Dock = System.Windows.Forms.DockStyle.Top
-        Me.Main.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.Office2007StartButton1, Me.RibbonTabItem1, Me.Settings})
+        Me.Main.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.Office2007StartButton1, Me.tabHome, Me.Settings})
         Me.Main.KeyTipsFont = New System.Drawing.Font("Tahoma", 7.0!)
         Me.Main.Location = New System.Drawing.Point(5, 1)
         Me.Main.Name = "Main"
@@ -457,7 +457,7 @@ Partial Public Class frmMain
         'RibbonPanel1
         '
         Me.RibbonPanel1.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
-        Me.RibbonPanel1.Controls.Add(Me.RibbonBar5)
+        Me.RibbonPanel1.Controls.Add(Me.rbnMovieInfo)
         Me.RibbonPanel1.Controls.Add(Me.rbnCopy)
         Me.RibbonPanel1.Controls.Add(Me.rbnCopyMode)
         Me.RibbonPanel1.Controls.Add(Me.rbnPreview)
@@ -472,24 +472,24 @@ Partial Public Class frmMain
         Me.RibbonPanel1.StyleMouseOver.CornerType = DevComponents.DotNetBar.eCornerType.Square
         Me.RibbonPanel1.TabIndex = 1
         '
-        'RibbonBar5
+        'rbnMovieInfo
         '
-        Me.RibbonBar5.AutoOverflowEnabled = True
-        Me.RibbonBar5.BackgroundMouseOverStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
-        Me.RibbonBar5.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
-        Me.RibbonBar5.ContainerControlProcessDialogKey = True
-        Me.RibbonBar5.Dock = System.Windows.Forms.DockStyle.Left
-        Me.RibbonBar5.HorizontalItemAlignment = DevComponents.DotNetBar.eHorizontalItemsAlignment.Center
-        Me.RibbonBar5.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer5})
-        Me.RibbonBar5.LicenseKey = "F962CEC7-CD8F-4911-A9E9-CAB39962FC1F"
-        Me.RibbonBar5.Location = New System.Drawing.Point(629, 0)
-        Me.RibbonBar5.Name = "RibbonBar5"
-        Me.RibbonBar5.Size = New System.Drawing.Size(121, 115)
-        Me.RibbonBar5.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
-        Me.RibbonBar5.TabIndex = 6
-        Me.RibbonBar5.Text = "Movie information"
-        Me.RibbonBar5.TitleStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
-        Me.RibbonBar5.TitleStyleMouseOver.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.rbnMovieInfo.AutoOverflowEnabled = True
+        Me.rbnMovieInfo.BackgroundMouseOverStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.rbnMovieInfo.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.rbnMovieInfo.ContainerControlProcessDialogKey = True
+        Me.rbnMovieInfo.Dock = System.Windows.Forms.DockStyle.Left
+        Me.rbnMovieInfo.HorizontalItemAlignment = DevComponents.DotNetBar.eHorizontalItemsAlignment.Center
+        Me.rbnMovieInfo.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ItemContainer5})
+        Me.rbnMovieInfo.LicenseKey = "F962CEC7-CD8F-4911-A9E9-CAB39962FC1F"
+        Me.rbnMovieInfo.Location = New System.Drawing.Point(629, 0)
+        Me.rbnMovieInfo.Name = "rbnMovieInfo"
+        Me.rbnMovieInfo.Size = New System.Drawing.Size(121, 115)
+        Me.rbnMovieInfo.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.rbnMovieInfo.TabIndex = 6
+        Me.rbnMovieInfo.Text = "Movie information"
+        Me.rbnMovieInfo.TitleStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.rbnMovieInfo.TitleStyleMouseOver.CornerType = DevComponents.DotNetBar.eCornerType.Square
         '
         'ItemContainer5
         '
@@ -499,7 +499,7 @@ Partial Public Class frmMain
         Me.ItemContainer5.MinimumSize = New System.Drawing.Size(96, 0)
         Me.ItemContainer5.Name = "ItemContainer5"
         Me.ItemContainer5.ResizeItemsToFit = False
-        Me.ItemContainer5.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ButtonItem10})
+        Me.ItemContainer5.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnMovieInfo})
         Me.ItemContainer5.TitleStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
         '
         'rbnCopy
@@ -590,8 +590,8 @@ Partial Public Class frmMain
         'RibbonPanel2
         '
         Me.RibbonPanel2.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
-        Me.RibbonPanel2.Controls.Add(Me.RibbonBar4)
-        Me.RibbonPanel2.Controls.Add(Me.RibbonBar2)
+        Me.RibbonPanel2.Controls.Add(Me.rbnSupport)
+        Me.RibbonPanel2.Controls.Add(Me.rbnLights)
         Me.RibbonPanel2.Controls.Add(Me.RibbonBar3)
         Me.RibbonPanel2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.RibbonPanel2.Location = New System.Drawing.Point(0, 53)
@@ -604,42 +604,42 @@ Partial Public Class frmMain
         Me.RibbonPanel2.TabIndex = 2
         Me.RibbonPanel2.Visible = False
         '
-        'RibbonBar4
+        'rbnSupport
         '
-        Me.RibbonBar4.AutoOverflowEnabled = True
-        Me.RibbonBar4.BackgroundMouseOverStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
-        Me.RibbonBar4.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
-        Me.RibbonBar4.ContainerControlProcessDialogKey = True
-        Me.RibbonBar4.Dock = System.Windows.Forms.DockStyle.Left
-        Me.RibbonBar4.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ButtonItem5, Me.ButtonItem17, Me.ButtonItem7, Me.ButtonItem9})
-        Me.RibbonBar4.ItemSpacing = 5
-        Me.RibbonBar4.LicenseKey = "F962CEC7-CD8F-4911-A9E9-CAB39962FC1F"
-        Me.RibbonBar4.Location = New System.Drawing.Point(314, 0)
-        Me.RibbonBar4.Name = "RibbonBar4"
-        Me.RibbonBar4.Size = New System.Drawing.Size(315, 115)
-        Me.RibbonBar4.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
-        Me.RibbonBar4.TabIndex = 2
-        Me.RibbonBar4.Text = "Support"
-        Me.RibbonBar4.TitleStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
-        Me.RibbonBar4.TitleStyleMouseOver.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.rbnSupport.AutoOverflowEnabled = True
+        Me.rbnSupport.BackgroundMouseOverStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.rbnSupport.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.rbnSupport.ContainerControlProcessDialogKey = True
+        Me.rbnSupport.Dock = System.Windows.Forms.DockStyle.Left
+        Me.rbnSupport.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnDonate, Me.btnRegister, Me.btnHelp, Me.btnShare})
+        Me.rbnSupport.ItemSpacing = 5
+        Me.rbnSupport.LicenseKey = "F962CEC7-CD8F-4911-A9E9-CAB39962FC1F"
+        Me.rbnSupport.Location = New System.Drawing.Point(314, 0)
+        Me.rbnSupport.Name = "rbnSupport"
+        Me.rbnSupport.Size = New System.Drawing.Size(315, 115)
+        Me.rbnSupport.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.rbnSupport.TabIndex = 2
+        Me.rbnSupport.Text = "Support"
+        Me.rbnSupport.TitleStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.rbnSupport.TitleStyleMouseOver.CornerType = DevComponents.DotNetBar.eCornerType.Square
         '
-        'RibbonBar2
+        'rbnLights
         '
-        Me.RibbonBar2.AutoOverflowEnabled = True
-        Me.RibbonBar2.BackgroundMouseOverStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
-        Me.RibbonBar2.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
-        Me.RibbonBar2.ContainerControlProcessDialogKey = True
-        Me.RibbonBar2.Dock = System.Windows.Forms.DockStyle.Left
-        Me.RibbonBar2.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.swLights})
-        Me.RibbonBar2.LicenseKey = "F962CEC7-CD8F-4911-A9E9-CAB39962FC1F"
-        Me.RibbonBar2.Location = New System.Drawing.Point(214, 0)
-        Me.RibbonBar2.Name = "RibbonBar2"
-        Me.RibbonBar2.Size = New System.Drawing.Size(100, 115)
-        Me.RibbonBar2.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
-        Me.RibbonBar2.TabIndex = 1
-        Me.RibbonBar2.Text = "Lights"
-        Me.RibbonBar2.TitleStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
-        Me.RibbonBar2.TitleStyleMouseOver.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.rbnLights.AutoOverflowEnabled = True
+        Me.rbnLights.BackgroundMouseOverStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.rbnLights.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.rbnLights.ContainerControlProcessDialogKey = True
+        Me.rbnLights.Dock = System.Windows.Forms.DockStyle.Left
+        Me.rbnLights.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.swLights})
+        Me.rbnLights.LicenseKey = "F962CEC7-CD8F-4911-A9E9-CAB39962FC1F"
+        Me.rbnLights.Location = New System.Drawing.Point(214, 0)
+        Me.rbnLights.Name = "rbnLights"
+        Me.rbnLights.Size = New System.Drawing.Size(100, 115)
+        Me.rbnLights.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.rbnLights.TabIndex = 1
+        Me.rbnLights.Text = "Lights"
+        Me.rbnLights.TitleStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.rbnLights.TitleStyleMouseOver.CornerType = DevComponents.DotNetBar.eCornerType.Square
         '
         'swLights
         '
@@ -652,7 +652,7 @@ Partial Public Class frmMain
         Me.RibbonBar3.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
         Me.RibbonBar3.ContainerControlProcessDialogKey = True
         Me.RibbonBar3.Dock = System.Windows.Forms.DockStyle.Left
-        Me.RibbonBar3.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ButtonItem3, Me.ButtonItem4})
+        Me.RibbonBar3.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnWebSite, Me.btnCheckUpdates})
         Me.RibbonBar3.ItemSpacing = 35
         Me.RibbonBar3.LicenseKey = "F962CEC7-CD8F-4911-A9E9-CAB39962FC1F"
         Me.RibbonBar3.Location = New System.Drawing.Point(3, 0)
@@ -703,7 +703,7 @@ Partial Public Class frmMain
         Me.ItemContainer3.LayoutOrientation = DevComponents.DotNetBar.eOrientation.Vertical
         Me.ItemContainer3.MinimumSize = New System.Drawing.Size(120, 0)
         Me.ItemContainer3.Name = "ItemContainer3"
-        Me.ItemContainer3.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ButtonItem6, Me.lblLanguage, Me.cboLanguages, Me.ButtonItem8})
+        Me.ItemContainer3.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ButtonItem6, Me.lblLanguage, Me.cboLanguages, Me.btnExit})
         Me.ItemContainer3.TitleStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
         '
         'ButtonItem6
@@ -726,13 +726,13 @@ Partial Public Class frmMain
         Me.cboLanguages.ItemHeight = 14
         Me.cboLanguages.Name = "cboLanguages"
         '
-        'ButtonItem8
+        'btnExit
         '
-        Me.ButtonItem8.BeginGroup = True
-        Me.ButtonItem8.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
-        Me.ButtonItem8.Name = "ButtonItem8"
-        Me.ButtonItem8.SubItemsExpandWidth = 24
-        Me.ButtonItem8.Text = "&Exit"
+        Me.btnExit.BeginGroup = True
+        Me.btnExit.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
+        Me.btnExit.Name = "btnExit"
+        Me.btnExit.SubItemsExpandWidth = 24
+        Me.btnExit.Text = "&Exit"
         '
         'ItemContainer4
         '
@@ -740,23 +740,23 @@ Partial Public Class frmMain
         Me.ItemContainer4.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
         Me.ItemContainer4.HorizontalItemAlignment = DevComponents.DotNetBar.eHorizontalItemsAlignment.Right
         Me.ItemContainer4.Name = "ItemContainer4"
-        Me.ItemContainer4.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ButtonItem14})
+        Me.ItemContainer4.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnExitFooter})
         Me.ItemContainer4.TitleStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
         '
-        'ButtonItem14
+        'btnExitFooter
         '
-        Me.ButtonItem14.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
-        Me.ButtonItem14.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
-        Me.ButtonItem14.Name = "ButtonItem14"
-        Me.ButtonItem14.SubItemsExpandWidth = 24
-        Me.ButtonItem14.Text = "E&xit"
+        Me.btnExitFooter.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
+        Me.btnExitFooter.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.btnExitFooter.Name = "btnExitFooter"
+        Me.btnExitFooter.SubItemsExpandWidth = 24
+        Me.btnExitFooter.Text = "E&xit"
         '
-        'RibbonTabItem1
+        'tabHome
         '
-        Me.RibbonTabItem1.Checked = True
-        Me.RibbonTabItem1.Name = "RibbonTabItem1"
-        Me.RibbonTabItem1.Panel = Me.RibbonPanel1
-        Me.RibbonTabItem1.Text = "Main"
+        Me.tabHome.Checked = True
+        Me.tabHome.Name = "tabHome"
+        Me.tabHome.Panel = Me.RibbonPanel1
+        Me.tabHome.Text = "Main"
         '
         'Settings
         '

@@ -97,10 +97,10 @@ Partial Class frmMain
     Friend WithEvents n3gpvideobitrate As System.Windows.Forms.NumericUpDown
     Friend WithEvents Label60 As System.Windows.Forms.Label
     Friend WithEvents lblSaveTo As System.Windows.Forms.LinkLabel
-    Friend WithEvents RibbonBar4 As DevComponents.DotNetBar.RibbonBar
-    Friend WithEvents ButtonItem5 As DevComponents.DotNetBar.ButtonItem
-    Friend WithEvents ButtonItem17 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents rbnSupport As DevComponents.DotNetBar.RibbonBar
+    Friend WithEvents btnDonate As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnRegister As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents chkSplitChunks As System.Windows.Forms.CheckBox
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents lblMinutes As System.Windows.Forms.Label
     Friend WithEvents cboChunkSize As System.Windows.Forms.NumericUpDown
 End Class

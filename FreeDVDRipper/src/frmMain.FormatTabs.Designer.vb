@@ -103,7 +103,7 @@ Partial Class frmMain
         Me.rbnOutputDevices.ContainerControlProcessDialogKey = True
         Me.rbnOutputDevices.Dock = System.Windows.Forms.DockStyle.Fill
         Me.rbnOutputDevices.HorizontalItemAlignment = DevComponents.DotNetBar.eHorizontalItemsAlignment.Center
-        Me.rbnOutputDevices.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ButtonItem15, Me.ButtonItem20, Me.ButtonItem21, Me.ButtonItem22, Me.ButtonItem23, Me.ButtonItem25, Me.ButtonItem19, Me.ButtonItem26, Me.ButtonItem24, Me.ButtonItem27})
+        Me.rbnOutputDevices.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnIpodTouch, Me.ButtonItem20, Me.ButtonItem21, Me.ButtonItem22, Me.ButtonItem23, Me.ButtonItem25, Me.ButtonItem19, Me.ButtonItem26, Me.ButtonItem24, Me.ButtonItem27})
         Me.rbnOutputDevices.LicenseKey = "F962CEC7-CD8F-4911-A9E9-CAB39962FC1F"
         Me.rbnOutputDevices.Location = New System.Drawing.Point(0, 0)
         Me.rbnOutputDevices.Name = "rbnOutputDevices"

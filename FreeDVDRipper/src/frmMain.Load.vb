@@ -22,7 +22,7 @@ Partial Public Class frmMain
         ' The menu marks, blank placeholders for art that is missing.
         imgMenuItems.Images.Add("dvd", New Bitmap(16, 16))
         imgMenuItems.Images.Add("ok", New Bitmap(16, 16))
-        ButtonItem10.Enabled = True
+        btnMovieInfo.Enabled = True
 
         swLights.Value = My.Settings.lgth
         updateTheme()

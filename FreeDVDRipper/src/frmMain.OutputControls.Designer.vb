@@ -26,7 +26,7 @@ Partial Class frmMain
     Friend WithEvents btnAVI As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents SuperTabControlPanel6 As DevComponents.DotNetBar.SuperTabControlPanel
     Friend WithEvents rbnOutputDevices As DevComponents.DotNetBar.RibbonBar
-    Friend WithEvents ButtonItem15 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnIpodTouch As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents ButtonItem20 As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents ButtonItem21 As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents ButtonItem22 As DevComponents.DotNetBar.ButtonItem
@@ -63,7 +63,7 @@ Partial Class frmMain
     Friend WithEvents tabAdvRMVB As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents SuperTabControlPanel11 As DevComponents.DotNetBar.SuperTabControlPanel
     Friend WithEvents tabAdvAVI As DevComponents.DotNetBar.SuperTabItem
-    Friend WithEvents RibbonBar1 As DevComponents.DotNetBar.RibbonBar
+    Friend WithEvents rbnOutputQuality As DevComponents.DotNetBar.RibbonBar
     Friend WithEvents btnQty1080p As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents btnQty720p As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents btnQtyHigh As DevComponents.DotNetBar.ButtonItem
@@ -71,7 +71,7 @@ Partial Class frmMain
     Friend WithEvents btnQtyStd As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents btnQtyPortable As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents btnQtyWeb As DevComponents.DotNetBar.ButtonItem
-    Friend WithEvents RibbonBar2 As DevComponents.DotNetBar.RibbonBar
+    Friend WithEvents rbnLights As DevComponents.DotNetBar.RibbonBar
     Friend WithEvents swLights As DevComponents.DotNetBar.SwitchButtonItem
     Friend WithEvents txtChunkSize As System.Windows.Forms.MaskedTextBox
     Friend WithEvents Label2 As System.Windows.Forms.Label

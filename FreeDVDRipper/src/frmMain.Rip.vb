@@ -10,7 +10,7 @@ Partial Public Class frmMain
     ''' cell's column decides which one is set. Val gives 0 for a non-numeric title cell. Errors are
     ''' passed over.
     ''' </summary>
-    Private Sub ComBoxBoxValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBoxValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             Dim cbo As DataGridViewComboBoxEditingControl
             cbo = sender
@@ -49,8 +49,8 @@ Partial Public Class frmMain
             If TypeOf (e.Control) Is DataGridViewComboBoxEditingControl Then
                 Dim CBO As DataGridViewComboBoxEditingControl
                 CBO = e.Control
-                RemoveHandler CBO.SelectedValueChanged, AddressOf ComBoxBoxValueChanged
-                AddHandler CBO.SelectedValueChanged, AddressOf ComBoxBoxValueChanged
+                RemoveHandler CBO.SelectedValueChanged, AddressOf ComboBoxValueChanged
+                AddHandler CBO.SelectedValueChanged, AddressOf ComboBoxValueChanged
             End If
         Catch ex As Exception
 
@@ -70,7 +70,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowsePath.Click
+    Private Sub btnBrowsePath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowsePath.Click
         Dim selectedPath As String = DVDR.BrowseFolder("Browse for folder to store your video")
         ' Only an existing, non-empty path is accepted. RipTitle reads txtOutPut.Text, so both
         ' values are kept in step here.
@@ -80,7 +80,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub ButtonItem28_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn3GP.Click
+    Private Sub btn3GP_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn3GP.Click
 
     End Sub
 
@@ -440,7 +440,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblSaveTo.LinkClicked
+    Private Sub lblSaveTo_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblSaveTo.LinkClicked
         Try
             ' The path is quoted so folders with spaces open correctly.
             Shell("explorer """ + Me.txtOutPut.Text + """", AppWinStyle.NormalFocus)
@@ -572,7 +572,7 @@ Partial Public Class frmMain
             If (MessageBox.Show(getLangString("item42"), "Done", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes) Then
                 Dim evt As New LinkLabelLinkClickedEventArgs(New LinkLabel.Link)
 
-                LinkLabel1_LinkClicked(lblSaveTo, evt)
+                lblSaveTo_LinkClicked(lblSaveTo, evt)
             End If
             Return False
         End If
@@ -615,29 +615,29 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub ButtonItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQtyMed.Click
+    Private Sub btnQtyMed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQtyMed.Click
         UpdateSettings("MEDIUM")
     End Sub
 
-    Private Sub ButtonItem17_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonItem17.Click
+    Private Sub btnRegister_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRegister.Click
 
         Shell("explorer ""http://www.videotool.example/register.html""", AppWinStyle.MinimizedFocus)
     End Sub
 
-    Private Sub ButtonItem8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonItem8.Click, ButtonItem14.Click
+    Private Sub btnExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.Click, btnExitFooter.Click
         End
     End Sub
 
-    Private Sub ButtonItem15_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonItem15.Click
+    Private Sub btnIpodTouch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnIpodTouch.Click
         SetOutPutDevice("IPOD")
 
     End Sub
 
-    Private Sub RibbonTabItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RibbonTabItem1.Click
+    Private Sub tabHome_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabHome.Click
 
     End Sub
 
-    Private Sub RibbonTabItem1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles RibbonTabItem1.DoubleClick
+    Private Sub tabHome_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabHome.DoubleClick
 
     End Sub
 
@@ -649,17 +649,17 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub ButtonItem7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonItem7.Click
+    Private Sub btnHelp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnHelp.Click
         Shell("explorer ""http://www.videotool.example/help.html""", AppWinStyle.MinimizedFocus)
     End Sub
 
-    Private Sub ButtonItem3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonItem3.Click
+    Private Sub btnWebSite_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnWebSite.Click
         Shell("explorer ""http://www.videotool.example/""", AppWinStyle.MinimizedFocus)
     End Sub
 
-    Private Sub ButtonItem4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonItem4.Click
+    Private Sub btnCheckUpdates_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCheckUpdates.Click
         On Error Resume Next
-        ButtonItem4.Enabled = False
+        btnCheckUpdates.Enabled = False
         CheckUpdates(True)
     End Sub
 

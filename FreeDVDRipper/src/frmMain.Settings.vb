@@ -76,7 +76,7 @@ Partial Public Class frmMain
       xmlDoc.LoadXml(xmlContent)
       'set Language
       'Ribbon Home
-      RibbonTabItem1.Text = xmlDoc.GetElementsByTagName("item1").Item(0).Attributes("value").Value
+      tabHome.Text = xmlDoc.GetElementsByTagName("item1").Item(0).Attributes("value").Value
       'Ribbon Settings
       Settings.Text = xmlDoc.GetElementsByTagName("item2").Item(0).Attributes("value").Value
 
@@ -91,17 +91,17 @@ Partial Public Class frmMain
 
 
       'Titles Tab
-      RibbonBar5.Text = xmlDoc.GetElementsByTagName("item9").Item(0).Attributes("value").Value
-      ButtonItem10.Text = xmlDoc.GetElementsByTagName("item10").Item(0).Attributes("value").Value
+      rbnMovieInfo.Text = xmlDoc.GetElementsByTagName("item9").Item(0).Attributes("value").Value
+      btnMovieInfo.Text = xmlDoc.GetElementsByTagName("item10").Item(0).Attributes("value").Value
 
       lblSaveTo.Text = xmlDoc.GetElementsByTagName("item11").Item(0).Attributes("value").Value
       lblTitleNum.Text = xmlDoc.GetElementsByTagName("item12").Item(0).Attributes("value").Value
 
-      tabExpermode.Tabs("tabTitles").Text = xmlDoc.GetElementsByTagName("item13").Item(0).Attributes("value").Value
-      tabExpermode.Tabs("tabSettings").Text = xmlDoc.GetElementsByTagName("item14").Item(0).Attributes("value").Value
-      tabExpermode.Tabs("tabCrop").Text = xmlDoc.GetElementsByTagName("item15").Item(0).Attributes("value").Value
+      tabExpertMode.Tabs("tabTitles").Text = xmlDoc.GetElementsByTagName("item13").Item(0).Attributes("value").Value
+      tabExpertMode.Tabs("tabSettings").Text = xmlDoc.GetElementsByTagName("item14").Item(0).Attributes("value").Value
+      tabExpertMode.Tabs("tabCrop").Text = xmlDoc.GetElementsByTagName("item15").Item(0).Attributes("value").Value
 
-      tabExpermode.Tabs("btnLoadAllTitles").Text = xmlDoc.GetElementsByTagName("item16").Item(0).Attributes("value").Value
+      tabExpertMode.Tabs("btnLoadAllTitles").Text = xmlDoc.GetElementsByTagName("item16").Item(0).Attributes("value").Value
 
       ' item12 is also used for lblTitleNum, and item27 for btnSubtitles. Changing one of those
       ' entries changes both controls.
@@ -116,8 +116,8 @@ Partial Public Class frmMain
       rbnPreview.Text = xmlDoc.GetElementsByTagName("item22").Item(0).Attributes("value").Value
       chkSplitChunks.Text = xmlDoc.GetElementsByTagName("item23").Item(0).Attributes("value").Value
 
-      Label1.Text = xmlDoc.GetElementsByTagName("item24").Item(0).Attributes("value").Value
-      LabelX1.Text = xmlDoc.GetElementsByTagName("item28").Item(0).Attributes("value").Value
+      lblMinutes.Text = xmlDoc.GetElementsByTagName("item24").Item(0).Attributes("value").Value
+      lblIncludeItems.Text = xmlDoc.GetElementsByTagName("item28").Item(0).Attributes("value").Value
 
       btnMovie.Text = xmlDoc.GetElementsByTagName("item25").Item(0).Attributes("value").Value
       btnExtras.Text = xmlDoc.GetElementsByTagName("item26").Item(0).Attributes("value").Value
@@ -128,17 +128,17 @@ Partial Public Class frmMain
 
       rbnOutputFormats.Text = xmlDoc.GetElementsByTagName("item31").Item(0).Attributes("value").Value
 
-      RibbonBar1.Text = xmlDoc.GetElementsByTagName("item32").Item(0).Attributes("value").Value
-      ButtonItem3.Text = xmlDoc.GetElementsByTagName("item45").Item(0).Attributes("value").Value
-      ButtonItem4.Text = xmlDoc.GetElementsByTagName("item46").Item(0).Attributes("value").Value
+      rbnOutputQuality.Text = xmlDoc.GetElementsByTagName("item32").Item(0).Attributes("value").Value
+      btnWebSite.Text = xmlDoc.GetElementsByTagName("item45").Item(0).Attributes("value").Value
+      btnCheckUpdates.Text = xmlDoc.GetElementsByTagName("item46").Item(0).Attributes("value").Value
 
-      RibbonBar2.Text = xmlDoc.GetElementsByTagName("item47").Item(0).Attributes("value").Value
-      ButtonItem5.Text = xmlDoc.GetElementsByTagName("item48").Item(0).Attributes("value").Value
-      ButtonItem17.Text = xmlDoc.GetElementsByTagName("item49").Item(0).Attributes("value").Value
-      ButtonItem7.Text = xmlDoc.GetElementsByTagName("item50").Item(0).Attributes("value").Value
-      ButtonItem9.Text = xmlDoc.GetElementsByTagName("item51").Item(0).Attributes("value").Value
+      rbnLights.Text = xmlDoc.GetElementsByTagName("item47").Item(0).Attributes("value").Value
+      btnDonate.Text = xmlDoc.GetElementsByTagName("item48").Item(0).Attributes("value").Value
+      btnRegister.Text = xmlDoc.GetElementsByTagName("item49").Item(0).Attributes("value").Value
+      btnHelp.Text = xmlDoc.GetElementsByTagName("item50").Item(0).Attributes("value").Value
+      btnShare.Text = xmlDoc.GetElementsByTagName("item51").Item(0).Attributes("value").Value
 
-      RibbonBar4.Text = xmlDoc.GetElementsByTagName("item52").Item(0).Attributes("value").Value
+      rbnSupport.Text = xmlDoc.GetElementsByTagName("item52").Item(0).Attributes("value").Value
       easyBar.Text = xmlDoc.GetElementsByTagName("item53").Item(0).Attributes("value").Value
       xmlLang = Nothing
       ' The parsed document is kept in xmlLang only after all controls have been updated from it.
@@ -192,16 +192,16 @@ Partial Public Class frmMain
 
     ' This runs on every path, including failed downloads, because On Error Resume Next never
     ' leaves the Sub early.
-    ButtonItem4.Enabled = True
+    btnCheckUpdates.Enabled = True
 
   End Sub
 
 #Region "Buttons"
-  Private Sub ButtonItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem5.Click
+  Private Sub btnDonate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDonate.Click
     Shell("explorer ""http://www.product-site.example/donate.html""")
   End Sub
 
-  Private Sub ButtonItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem10.Click
+  Private Sub btnMovieInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMovieInfo.Click
     On Error Resume Next
     If currentDVD.DVDInfo Is Nothing Then
       MsgBox("Please insert and load a DVD Movie first", MsgBoxStyle.Information, "Movie not found!")
@@ -218,7 +218,7 @@ Partial Public Class frmMain
       .lnkYear.Text = infoLoaded.Year
       .lnkLength.Text = infoLoaded.Length
       .lnkRating.Text = infoLoaded.Rating
-      .lnkGenere.Text = infoLoaded.Genre
+      .lnkGenre.Text = infoLoaded.Genre
       .lnkStudio.Text = infoLoaded.Studio
       .lnkCasting.Text = infoLoaded.Cast
 

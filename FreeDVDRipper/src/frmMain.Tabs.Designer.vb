@@ -36,17 +36,17 @@ Partial Public Class frmMain
         Me.easyBar.TitleStyleMouseOver.CornerType = DevComponents.DotNetBar.eCornerType.Square
         Me.easyBar.VerticalItemAlignment = DevComponents.DotNetBar.eVerticalItemsAlignment.Middle
         '
-        'LabelX1
+        'lblIncludeItems
         '
-        Me.LabelX1.AutoSize = True
-        Me.LabelX1.BackColor = System.Drawing.Color.Transparent
-        Me.LabelX1.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
-        Me.LabelX1.ForeColor = System.Drawing.Color.White
-        Me.LabelX1.Location = New System.Drawing.Point(12, 27)
-        Me.LabelX1.Name = "LabelX1"
-        Me.LabelX1.Size = New System.Drawing.Size(268, 15)
-        Me.LabelX1.TabIndex = 39
-        Me.LabelX1.Text = "Select which items do you want to include in your copy"
+        Me.lblIncludeItems.AutoSize = True
+        Me.lblIncludeItems.BackColor = System.Drawing.Color.Transparent
+        Me.lblIncludeItems.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.lblIncludeItems.ForeColor = System.Drawing.Color.White
+        Me.lblIncludeItems.Location = New System.Drawing.Point(12, 27)
+        Me.lblIncludeItems.Name = "lblIncludeItems"
+        Me.lblIncludeItems.Size = New System.Drawing.Size(268, 15)
+        Me.lblIncludeItems.TabIndex = 39
+        Me.lblIncludeItems.Text = "Select which items do you want to include in your copy"
         '
         'backPanel
         '
@@ -57,17 +57,17 @@ Partial Public Class frmMain
         Me.backPanel.Controls.Add(Me.lblTitleNum)
         Me.backPanel.Controls.Add(Me.lblSlash)
         Me.backPanel.Controls.Add(Me.lblTotalDuration)
-        Me.backPanel.Controls.Add(Me.tabExpermode)
+        Me.backPanel.Controls.Add(Me.tabExpertMode)
         Me.backPanel.Controls.Add(Me.panelOutPut)
         Me.backPanel.Controls.Add(Me.superTabOutPut)
-        Me.backPanel.Controls.Add(Me.LabelX1)
+        Me.backPanel.Controls.Add(Me.lblIncludeItems)
         Me.backPanel.Controls.Add(Me.easyBar)
         Me.backPanel.Controls.Add(Me.TableLayoutPanel1)
         Me.backPanel.Controls.Add(Me.lblPosition)
         Me.backPanel.Controls.Add(Me.DVDR)
         Me.backPanel.Controls.Add(Me.chkSplitChunks)
         Me.backPanel.Controls.Add(Me.cboChunkSize)
-        Me.backPanel.Controls.Add(Me.Label1)
+        Me.backPanel.Controls.Add(Me.lblMinutes)
         Me.backPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.backPanel.Location = New System.Drawing.Point(5, 174)
         Me.backPanel.Name = "backPanel"
@@ -111,36 +111,36 @@ Partial Public Class frmMain
         Me.lblTotalDuration.TabIndex = 41
         Me.lblTotalDuration.Text = "00:00:00"
         '
-        'tabExpermode
+        'tabExpertMode
         '
-        Me.tabExpermode.BackColor = System.Drawing.Color.Transparent
-        '
-        '
+        Me.tabExpertMode.BackColor = System.Drawing.Color.Transparent
         '
         '
         '
         '
-        Me.tabExpermode.ControlBox.CloseBox.Name = ""
+        '
+        '
+        Me.tabExpertMode.ControlBox.CloseBox.Name = ""
         '
         '
         '
-        Me.tabExpermode.ControlBox.MenuBox.Name = ""
-        Me.tabExpermode.ControlBox.Name = ""
-        Me.tabExpermode.ControlBox.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.tabExpermode.ControlBox.MenuBox, Me.tabExpermode.ControlBox.CloseBox})
-        Me.tabExpermode.Controls.Add(Me.SuperTabControlPanel1)
-        Me.tabExpermode.Controls.Add(Me.SuperTabControlPanel3)
-        Me.tabExpermode.Controls.Add(Me.SuperTabControlPanel2)
-        Me.tabExpermode.Location = New System.Drawing.Point(4, 5)
-        Me.tabExpermode.Name = "tabExpermode"
-        Me.tabExpermode.ReorderTabsEnabled = True
-        Me.tabExpermode.SelectedTabFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
-        Me.tabExpermode.SelectedTabIndex = 0
-        Me.tabExpermode.Size = New System.Drawing.Size(402, 226)
-        Me.tabExpermode.TabFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.tabExpermode.TabIndex = 40
-        Me.tabExpermode.Tabs.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.tabTitles, Me.tabSettings, Me.tabCrop, Me.btnLoadAllTitles})
-        Me.tabExpermode.Text = "Exper Mode"
-        Me.tabExpermode.Visible = False
+        Me.tabExpertMode.ControlBox.MenuBox.Name = ""
+        Me.tabExpertMode.ControlBox.Name = ""
+        Me.tabExpertMode.ControlBox.SubItems.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.tabExpertMode.ControlBox.MenuBox, Me.tabExpertMode.ControlBox.CloseBox})
+        Me.tabExpertMode.Controls.Add(Me.SuperTabControlPanel1)
+        Me.tabExpertMode.Controls.Add(Me.SuperTabControlPanel3)
+        Me.tabExpertMode.Controls.Add(Me.SuperTabControlPanel2)
+        Me.tabExpertMode.Location = New System.Drawing.Point(4, 5)
+        Me.tabExpertMode.Name = "tabExpertMode"
+        Me.tabExpertMode.ReorderTabsEnabled = True
+        Me.tabExpertMode.SelectedTabFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.tabExpertMode.SelectedTabIndex = 0
+        Me.tabExpertMode.Size = New System.Drawing.Size(402, 226)
+        Me.tabExpertMode.TabFont = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.tabExpertMode.TabIndex = 40
+        Me.tabExpertMode.Tabs.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.tabTitles, Me.tabSettings, Me.tabCrop, Me.btnLoadAllTitles})
+        Me.tabExpertMode.Text = "Exper Mode"
+        Me.tabExpertMode.Visible = False
         '
         'SuperTabControlPanel1
         '
@@ -625,7 +625,7 @@ Partial Public Class frmMain
         '
         'SuperTabControlPanel5
         '
-        Me.SuperTabControlPanel5.Controls.Add(Me.RibbonBar1)
+        Me.SuperTabControlPanel5.Controls.Add(Me.rbnOutputQuality)
         Me.SuperTabControlPanel5.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SuperTabControlPanel5.Location = New System.Drawing.Point(0, 0)
         Me.SuperTabControlPanel5.Name = "SuperTabControlPanel5"
@@ -633,26 +633,26 @@ Partial Public Class frmMain
         Me.SuperTabControlPanel5.TabIndex = 0
         Me.SuperTabControlPanel5.TabItem = Me.tabEasyOutQuality
         '
-        'RibbonBar1
+        'rbnOutputQuality
         '
-        Me.RibbonBar1.AutoOverflowEnabled = True
-        Me.RibbonBar1.BackgroundMouseOverStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
-        Me.RibbonBar1.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
-        Me.RibbonBar1.ContainerControlProcessDialogKey = True
-        Me.RibbonBar1.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.RibbonBar1.HorizontalItemAlignment = DevComponents.DotNetBar.eHorizontalItemsAlignment.Center
-        Me.RibbonBar1.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnQty1080p, Me.btnQty720p, Me.btnQtyHigh, Me.btnQtyMed, Me.btnQtyStd, Me.btnQtyPortable, Me.btnQtyWeb})
-        Me.RibbonBar1.ItemSpacing = 10
-        Me.RibbonBar1.LicenseKey = "F962CEC7-CD8F-4911-A9E9-CAB39962FC1F"
-        Me.RibbonBar1.Location = New System.Drawing.Point(0, 0)
-        Me.RibbonBar1.Name = "RibbonBar1"
-        Me.RibbonBar1.Size = New System.Drawing.Size(756, 145)
-        Me.RibbonBar1.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
-        Me.RibbonBar1.TabIndex = 2
-        Me.RibbonBar1.Text = "Select Output Quality"
-        Me.RibbonBar1.TitleStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
-        Me.RibbonBar1.TitleStyleMouseOver.CornerType = DevComponents.DotNetBar.eCornerType.Square
-        Me.RibbonBar1.VerticalItemAlignment = DevComponents.DotNetBar.eVerticalItemsAlignment.Middle
+        Me.rbnOutputQuality.AutoOverflowEnabled = True
+        Me.rbnOutputQuality.BackgroundMouseOverStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.rbnOutputQuality.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.rbnOutputQuality.ContainerControlProcessDialogKey = True
+        Me.rbnOutputQuality.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.rbnOutputQuality.HorizontalItemAlignment = DevComponents.DotNetBar.eHorizontalItemsAlignment.Center
+        Me.rbnOutputQuality.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnQty1080p, Me.btnQty720p, Me.btnQtyHigh, Me.btnQtyMed, Me.btnQtyStd, Me.btnQtyPortable, Me.btnQtyWeb})
+        Me.rbnOutputQuality.ItemSpacing = 10
+        Me.rbnOutputQuality.LicenseKey = "F962CEC7-CD8F-4911-A9E9-CAB39962FC1F"
+        Me.rbnOutputQuality.Location = New System.Drawing.Point(0, 0)
+        Me.rbnOutputQuality.Name = "rbnOutputQuality"
+        Me.rbnOutputQuality.Size = New System.Drawing.Size(756, 145)
+        Me.rbnOutputQuality.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.rbnOutputQuality.TabIndex = 2
+        Me.rbnOutputQuality.Text = "Select Output Quality"
+        Me.rbnOutputQuality.TitleStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.rbnOutputQuality.TitleStyleMouseOver.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.rbnOutputQuality.VerticalItemAlignment = DevComponents.DotNetBar.eVerticalItemsAlignment.Middle
         '
         'tabEasyOutQuality
         '

@@ -13,18 +13,18 @@ Partial Class frmMain
     Friend WithEvents ItemContainer2 As DevComponents.DotNetBar.ItemContainer
     Friend WithEvents ItemContainer3 As DevComponents.DotNetBar.ItemContainer
     Friend WithEvents ButtonItem6 As DevComponents.DotNetBar.ButtonItem
-    Friend WithEvents ButtonItem8 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnExit As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents ItemContainer4 As DevComponents.DotNetBar.ItemContainer
-    Friend WithEvents ButtonItem14 As DevComponents.DotNetBar.ButtonItem
-    Friend WithEvents RibbonTabItem1 As DevComponents.DotNetBar.RibbonTabItem
+    Friend WithEvents btnExitFooter As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents tabHome As DevComponents.DotNetBar.RibbonTabItem
     Friend WithEvents Settings As DevComponents.DotNetBar.RibbonTabItem
     Friend WithEvents ButtonItem2 As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents QatCustomizeItem2 As DevComponents.DotNetBar.QatCustomizeItem
     Friend WithEvents btnOpenDVD As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents btnOpenFolder As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents RibbonBar3 As DevComponents.DotNetBar.RibbonBar
-    Friend WithEvents ButtonItem3 As DevComponents.DotNetBar.ButtonItem
-    Friend WithEvents ButtonItem4 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnWebSite As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnCheckUpdates As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents Bar1 As DevComponents.DotNetBar.Bar
     Friend WithEvents progressAnim As DevComponents.DotNetBar.CircularProgressItem
     Friend WithEvents statusBarText As DevComponents.DotNetBar.LabelItem
@@ -45,9 +45,9 @@ Partial Class frmMain
     Friend WithEvents btnMovie As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents btnExtras As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents btnSubtitles As DevComponents.DotNetBar.ButtonItem
-    Friend WithEvents LabelX1 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents lblIncludeItems As DevComponents.DotNetBar.LabelX
     Friend WithEvents backPanel As DevComponents.DotNetBar.Ribbon.RibbonClientPanel
-    Friend WithEvents tabExpermode As DevComponents.DotNetBar.SuperTabControl
+    Friend WithEvents tabExpertMode As DevComponents.DotNetBar.SuperTabControl
     Friend WithEvents SuperTabControlPanel1 As DevComponents.DotNetBar.SuperTabControlPanel
     Friend WithEvents tabTitles As DevComponents.DotNetBar.SuperTabItem
     Friend WithEvents SuperTabControlPanel2 As DevComponents.DotNetBar.SuperTabControlPanel

@@ -302,7 +302,7 @@ Partial Public Class frmMain
     Private Sub btnEasyMode_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnEasyMode.Click
         panelOutPut.Top = 211
         easyBar.Visible = sender.checked
-        tabExpermode.Visible = Not sender.checked
+        tabExpertMode.Visible = Not sender.checked
         updateTabs()
     End Sub
 
@@ -311,7 +311,7 @@ Partial Public Class frmMain
         panelOutPut.Top = 231
         backPanel.Refresh()
 
-        tabExpermode.Visible = sender.checked
+        tabExpertMode.Visible = sender.checked
         updateTabs()
         If Not currentDVD Is Nothing Then
             If Not currentStat = appStatus.statRipping Then
@@ -424,7 +424,7 @@ Partial Public Class frmMain
                 lblCurrentDuration.Text = formatTimeLen(currentDVD(tNum).Duration)
                 lblNewduration.Text = formatTimeLen(TitleNewEnd - TitleNewStart)
                 tabCrop.Visible = True
-                tabExpermode.SelectedTab = tabCrop
+                tabExpertMode.SelectedTab = tabCrop
 
             End If
         End If
@@ -482,7 +482,7 @@ Partial Public Class frmMain
         col.Visible = Not chkSubtitles.Checked
     End Sub
 
-    Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelCrop.Click
+    Private Sub btnCancelCrop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelCrop.Click
         tabCrop.Visible = False
     End Sub
 
@@ -571,7 +571,7 @@ Partial Public Class frmMain
                     End If
                 Next
                 tabCrop.Visible = False
-                tabExpermode.SelectedTab = tabTitles
+                tabExpertMode.SelectedTab = tabTitles
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Set crop", MessageBoxButtons.OK, MessageBoxIcon.Error)

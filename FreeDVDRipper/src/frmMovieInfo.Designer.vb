@@ -33,15 +33,15 @@ Partial Class frmMovieInfo
         Me.Label6 = New System.Windows.Forms.Label()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.Label8 = New System.Windows.Forms.Label()
-        Me.ButtonX1 = New DevComponents.DotNetBar.ButtonX()
-        Me.ButtonX2 = New DevComponents.DotNetBar.ButtonX()
+        Me.btnClose = New DevComponents.DotNetBar.ButtonX()
+        Me.btnBuyMore = New DevComponents.DotNetBar.ButtonX()
         Me.textDescription = New System.Windows.Forms.TextBox()
         Me.lnkTitle = New System.Windows.Forms.LinkLabel()
         Me.StyleManager1 = New DevComponents.DotNetBar.StyleManager(Me.components)
         Me.lnkYear = New System.Windows.Forms.LinkLabel()
         Me.lnkLength = New System.Windows.Forms.LinkLabel()
         Me.lnkRating = New System.Windows.Forms.LinkLabel()
-        Me.lnkGenere = New System.Windows.Forms.LinkLabel()
+        Me.lnkGenre = New System.Windows.Forms.LinkLabel()
         Me.lnkStudio = New System.Windows.Forms.LinkLabel()
         Me.lnkCasting = New System.Windows.Forms.LinkLabel()
         CType(Me.picBox, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -130,28 +130,28 @@ Partial Class frmMovieInfo
         Me.Label8.TabIndex = 8
         Me.Label8.Text = "Description:"
         '
-        'ButtonX1
+        'btnClose
         '
-        Me.ButtonX1.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.ButtonX1.ColorTable = CType(3, DevComponents.DotNetBar.eButtonColor)
-        Me.ButtonX1.Location = New System.Drawing.Point(360, 442)
-        Me.ButtonX1.Name = "ButtonX1"
-        Me.ButtonX1.Size = New System.Drawing.Size(88, 34)
-        Me.ButtonX1.Style = CType(8, DevComponents.DotNetBar.eDotNetBarStyle)
-        Me.ButtonX1.TabIndex = 9
-        Me.ButtonX1.Text = "Close"
+        Me.btnClose.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnClose.ColorTable = CType(3, DevComponents.DotNetBar.eButtonColor)
+        Me.btnClose.Location = New System.Drawing.Point(360, 442)
+        Me.btnClose.Name = "btnClose"
+        Me.btnClose.Size = New System.Drawing.Size(88, 34)
+        Me.btnClose.Style = CType(8, DevComponents.DotNetBar.eDotNetBarStyle)
+        Me.btnClose.TabIndex = 9
+        Me.btnClose.Text = "Close"
         '
-        'ButtonX2
+        'btnBuyMore
         '
-        Me.ButtonX2.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.ButtonX2.ColorTable = CType(3, DevComponents.DotNetBar.eButtonColor)
-        Me.ButtonX2.Location = New System.Drawing.Point(12, 442)
-        Me.ButtonX2.Name = "ButtonX2"
-        Me.ButtonX2.Size = New System.Drawing.Size(150, 34)
-        Me.ButtonX2.Style = CType(8, DevComponents.DotNetBar.eDotNetBarStyle)
-        Me.ButtonX2.TabIndex = 10
-        Me.ButtonX2.Text = "Buy more movies like this"
-        Me.ButtonX2.Visible = False
+        Me.btnBuyMore.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnBuyMore.ColorTable = CType(3, DevComponents.DotNetBar.eButtonColor)
+        Me.btnBuyMore.Location = New System.Drawing.Point(12, 442)
+        Me.btnBuyMore.Name = "btnBuyMore"
+        Me.btnBuyMore.Size = New System.Drawing.Size(150, 34)
+        Me.btnBuyMore.Style = CType(8, DevComponents.DotNetBar.eDotNetBarStyle)
+        Me.btnBuyMore.TabIndex = 10
+        Me.btnBuyMore.Text = "Buy more movies like this"
+        Me.btnBuyMore.Visible = False
         '
         'textDescription
         '
@@ -202,14 +202,14 @@ Partial Class frmMovieInfo
         Me.lnkRating.TabStop = True
         Me.lnkRating.Text = "LinkLabel3"
         '
-        'lnkGenere
+        'lnkGenre
         '
-        Me.lnkGenere.Location = New System.Drawing.Point(209, 120)
-        Me.lnkGenere.Name = "lnkGenere"
-        Me.lnkGenere.Size = New System.Drawing.Size(238, 24)
-        Me.lnkGenere.TabIndex = 24
-        Me.lnkGenere.TabStop = True
-        Me.lnkGenere.Text = "LinkLabel4"
+        Me.lnkGenre.Location = New System.Drawing.Point(209, 120)
+        Me.lnkGenre.Name = "lnkGenre"
+        Me.lnkGenre.Size = New System.Drawing.Size(238, 24)
+        Me.lnkGenre.TabIndex = 24
+        Me.lnkGenre.TabStop = True
+        Me.lnkGenre.Text = "LinkLabel4"
         '
         'lnkStudio
         '
@@ -236,14 +236,14 @@ Partial Class frmMovieInfo
         Me.ClientSize = New System.Drawing.Size(460, 488)
         Me.Controls.Add(Me.lnkCasting)
         Me.Controls.Add(Me.lnkStudio)
-        Me.Controls.Add(Me.lnkGenere)
+        Me.Controls.Add(Me.lnkGenre)
         Me.Controls.Add(Me.lnkRating)
         Me.Controls.Add(Me.lnkLength)
         Me.Controls.Add(Me.lnkYear)
         Me.Controls.Add(Me.lnkTitle)
         Me.Controls.Add(Me.textDescription)
-        Me.Controls.Add(Me.ButtonX2)
-        Me.Controls.Add(Me.ButtonX1)
+        Me.Controls.Add(Me.btnBuyMore)
+        Me.Controls.Add(Me.btnClose)
         Me.Controls.Add(Me.Label8)
         Me.Controls.Add(Me.Label7)
         Me.Controls.Add(Me.Label6)
@@ -275,15 +275,15 @@ Partial Class frmMovieInfo
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents Label8 As System.Windows.Forms.Label
-    Friend WithEvents ButtonX1 As DevComponents.DotNetBar.ButtonX
-    Friend WithEvents ButtonX2 As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnClose As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnBuyMore As DevComponents.DotNetBar.ButtonX
     Friend WithEvents textDescription As System.Windows.Forms.TextBox
     Friend WithEvents lnkTitle As System.Windows.Forms.LinkLabel
     Friend WithEvents StyleManager1 As DevComponents.DotNetBar.StyleManager
     Friend WithEvents lnkYear As System.Windows.Forms.LinkLabel
     Friend WithEvents lnkLength As System.Windows.Forms.LinkLabel
     Friend WithEvents lnkRating As System.Windows.Forms.LinkLabel
-    Friend WithEvents lnkGenere As System.Windows.Forms.LinkLabel
+    Friend WithEvents lnkGenre As System.Windows.Forms.LinkLabel
     Friend WithEvents lnkStudio As System.Windows.Forms.LinkLabel
     Friend WithEvents lnkCasting As System.Windows.Forms.LinkLabel
 End Class

@@ -1,7 +1,7 @@
 Public Class frmMovieInfo
 
 
-    Private Sub ButtonX1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX1.Click
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
 
@@ -11,6 +11,6 @@ Public Class frmMovieInfo
         Me.StyleManager1.ManagerStyle = frmMain.StyleManager1.ManagerStyle
     End Sub
 
-    Private Sub ButtonX2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonX2.Click
+    Private Sub btnBuyMore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuyMore.Click
     End Sub
 End Class

@@ -103,7 +103,7 @@ Public Class ReadDVDID
         Dim oDVDInformation As New clsDVDInformation
         Dim oWebClient As New WebClient
         Dim oDVDXMLContent As New XmlDocument
-        Dim intAttemps As Integer
+        Dim intAttempts As Integer
         Dim strReturn As String
         Dim cleanDVDID As String
         Dim timeStamp As Double
@@ -137,13 +137,13 @@ Public Class ReadDVDID
             strReturn = oDVDXMLContent.ChildNodes.Item(1)("dvd")("title").InnerText
             oDVDInformation.Title = strReturn
 
-            ' intAttemps starts at 0, so at most two queries run, with a 1-second pause after an
+            ' intAttempts starts at 0, so at most two queries run, with a 1-second pause after an
             ' empty title.
-            If Len(strReturn) = 0 And intAttemps < 1 Then
+            If Len(strReturn) = 0 And intAttempts < 1 Then
                 'Send notification to DVDXML server about missing DVD
                 oWebClient.DownloadString("http://www.dvdxml.com/submit.php?dvdid=" & cleanDVDID)
                 Thread.Sleep(1000)
-                intAttemps += 1
+                intAttempts += 1
             Else
                 Exit Do
             End If

@@ -206,7 +206,7 @@ Public Class RipTests
                        form.btnEasyMode.RaiseClick()
                        Assert.Equal(720D, form.mp4Width.Value)
 
-                       form.ButtonItem15.RaiseClick()
+                       form.btnIpodTouch.RaiseClick()
                        Assert.True(form.btnMP4.Checked)
                        Assert.Equal(480D, form.mp4Width.Value)
                        Assert.Equal(1, form.cbomp4Codec.SelectedIndex)

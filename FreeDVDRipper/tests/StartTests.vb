@@ -6,10 +6,10 @@ Public Class StartTests
         UI.Run(Sub()
                    Dim form = UI.Main
                    Assert.True(form.Visible)
-                   Assert.Equal("Home", form.RibbonTabItem1.Text)
+                   Assert.Equal("Home", form.tabHome.Text)
                    Assert.Equal("Settings", form.Settings.Text)
                    Assert.True(form.RibbonPanel1.Visible)
-                   Assert.Contains(form.ButtonItem8, form.ItemContainer3.SubItems)
+                   Assert.Contains(form.btnExit, form.ItemContainer3.SubItems)
                    Assert.Equal("Ready", UI.StartStatus)
                    ' The easy and conversion profiles are read from the program's own folder.
                    FreeDVDRipper.ConversionProfiles.LoadEasyProfileSettings()
@@ -18,7 +18,7 @@ Public Class StartTests
                    form.Settings.RaiseClick()
                    Assert.True(form.RibbonPanel2.Visible)
                    Assert.False(form.RibbonPanel1.Visible)
-                   form.RibbonTabItem1.RaiseClick()
+                   form.tabHome.RaiseClick()
                    Assert.True(form.RibbonPanel1.Visible)
                End Sub)
     End Sub
@@ -33,18 +33,18 @@ Public Class StartTests
                    Try
                        form.cboLanguages.Items.Add("Testish")
                        form.cboLanguages.SelectedIndex = form.cboLanguages.Items.IndexOf("Testish")
-                       Assert.Equal("Casa", form.RibbonTabItem1.Text)
+                       Assert.Equal("Casa", form.tabHome.Text)
                        Assert.Equal("Testish", MySettings.Default.languageSelected)
 
                        Assert.False(form.loadLanguage("Klingon"))
-                       Assert.Equal("Casa", form.RibbonTabItem1.Text)
+                       Assert.Equal("Casa", form.tabHome.Text)
                        Assert.Equal("Testish", MySettings.Default.languageSelected)
                    Finally
                        File.Delete(langFile)
                        form.cboLanguages.Items.Remove("Testish")
                        form.cboLanguages.SelectedIndex = form.cboLanguages.Items.IndexOf("English")
                    End Try
-                   Assert.Equal("Home", form.RibbonTabItem1.Text)
+                   Assert.Equal("Home", form.tabHome.Text)
                    Assert.Equal("English", MySettings.Default.languageSelected)
                End Sub)
     End Sub

@@ -80,7 +80,7 @@ Public Class WebTests
                    Dim map = CType(GetPrivate(form, "currentDVD"), FreeDVDRipper.DVDMap)
                    Assert.Equal(id, map.DVDId)
                    Assert.True(UI.WaitFor(Function() map.DVDInfo IsNot Nothing, 20))
-                   form.ButtonItem10.RaiseClick()
+                   form.btnMovieInfo.RaiseClick()
                    Dim info = FreeDVDRipper.My.MyProject.Forms.frmMovieInfo
                    Try
                        Assert.True(info.Visible)
@@ -88,7 +88,7 @@ Public Class WebTests
                        Assert.Equal("1999", info.lnkYear.Text)
                        Assert.Equal("62 min", info.lnkLength.Text)
                        Assert.Equal("PG", info.lnkRating.Text)
-                       Assert.Equal("Drama", info.lnkGenere.Text)
+                       Assert.Equal("Drama", info.lnkGenre.Text)
                        Assert.Equal("Studio", info.lnkStudio.Text)
                        Assert.Equal("A, B", info.lnkCasting.Text)
                        Assert.Equal("Plot.", info.textDescription.Text)
@@ -105,7 +105,7 @@ Public Class WebTests
                    Dim programMain = UI.Main
                    Using form As New FreeDVDRipper.frmMain()
                        form.Show()
-                       Dim asked = UI.Answering(Sub() form.ButtonItem10.RaiseClick(), DialogResult.OK)
+                       Dim asked = UI.Answering(Sub() form.btnMovieInfo.RaiseClick(), DialogResult.OK)
                        Assert.Equal({"Please insert and load a DVD Movie first"}, asked)
                    End Using
                End Sub)
@@ -117,23 +117,23 @@ Public Class WebTests
                    Dim form = UI.Main
                    WebServices.Start("9.1.0.0")
                    Dim asked As List(Of String) = Nothing
-                   Dim opened = WebServices.Opened(Sub() asked = UI.Answering(Sub() form.ButtonItem4.RaiseClick(), DialogResult.Yes))
+                   Dim opened = WebServices.Opened(Sub() asked = UI.Answering(Sub() form.btnCheckUpdates.RaiseClick(), DialogResult.Yes))
                    Assert.Equal({String.Format(form.getLangString("item43"), "9.1.0.0")}, asked)
                    Assert.Equal("http://www.product-site.example/download_update.php", opened)
-                   Assert.True(form.ButtonItem4.Enabled)
+                   Assert.True(form.btnCheckUpdates.Enabled)
 
                    WebServices.Start("2.57.0.0")
-                   asked = UI.Answering(Sub() form.ButtonItem4.RaiseClick(), DialogResult.OK)
+                   asked = UI.Answering(Sub() form.btnCheckUpdates.RaiseClick(), DialogResult.OK)
                    Assert.Equal({form.getLangString("item44")}, asked)
                    WebServices.Start("1.0.0.0")
-                   asked = UI.Answering(Sub() form.ButtonItem4.RaiseClick(), DialogResult.OK)
+                   asked = UI.Answering(Sub() form.btnCheckUpdates.RaiseClick(), DialogResult.OK)
                    Assert.Equal({form.getLangString("item44")}, asked)
 
                    ' With no answer the failure is shown.
                    WebServices.Stop()
-                   asked = UI.Answering(Sub() form.ButtonItem4.RaiseClick(), DialogResult.OK)
+                   asked = UI.Answering(Sub() form.btnCheckUpdates.RaiseClick(), DialogResult.OK)
                    Assert.Single(asked)
-                   Assert.True(form.ButtonItem4.Enabled)
+                   Assert.True(form.btnCheckUpdates.Enabled)
                End Sub)
     End Sub
 
@@ -157,9 +157,9 @@ Public Class WebTests
         UI.Run(Sub()
                    Dim form = UI.Main
                    WebServices.Start("2.57.0.0")
-                   Assert.Equal("http://www.product-site.example/donate.html", WebServices.Opened(Sub() form.ButtonItem5.RaiseClick()))
-                   Assert.Equal("http://www.videotool.example/help.html", WebServices.Opened(Sub() form.ButtonItem7.RaiseClick()))
-                   Assert.Equal("http://www.videotool.example/", WebServices.Opened(Sub() form.ButtonItem3.RaiseClick()))
+                   Assert.Equal("http://www.product-site.example/donate.html", WebServices.Opened(Sub() form.btnDonate.RaiseClick()))
+                   Assert.Equal("http://www.videotool.example/help.html", WebServices.Opened(Sub() form.btnHelp.RaiseClick()))
+                   Assert.Equal("http://www.videotool.example/", WebServices.Opened(Sub() form.btnWebSite.RaiseClick()))
                    form.txtOutPut.Text = Path.Combine(Path.GetTempPath(), "my videos")
                    Assert.Equal(form.txtOutPut.Text, WebServices.Opened(Sub() CallPrivate(form.lblSaveTo, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(form.lblSaveTo.Links(0)))))
                End Sub)

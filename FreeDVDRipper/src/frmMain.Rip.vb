@@ -16,9 +16,9 @@ Partial Public Class frmMain
             cbo = sender
             If cbo.Items.Count > 0 Then
                 If titlesBox.Columns.Item("clmLangs").Index = titlesBox.CurrentCell.ColumnIndex Then
-                    currentDVD.Item(CInt(Val(titlesBox.Rows(cbo.EditingControlRowIndex).Cells("clmTitle").Value))).SelectedLanguage = cbo.SelectedIndex
+                    currentDVD.Item(Val(titlesBox.Rows(cbo.EditingControlRowIndex).Cells("clmTitle").Value)).SelectedLanguage = cbo.SelectedIndex
                 ElseIf titlesBox.Columns.Item("clmSubtitles").Index = titlesBox.CurrentCell.ColumnIndex Then
-                    currentDVD.Item(CInt(Val(titlesBox.Rows(cbo.EditingControlRowIndex).Cells("clmTitle").Value))).SelectedSubtitle = cbo.SelectedIndex
+                    currentDVD.Item(Val(titlesBox.Rows(cbo.EditingControlRowIndex).Cells("clmTitle").Value)).SelectedSubtitle = cbo.SelectedIndex
                 End If
             End If
         Catch ex As Exception
@@ -127,7 +127,7 @@ Partial Public Class frmMain
 
         With DVDR
             Dim bUseSubtitles As Boolean
-            Dim m_n_Sub As Integer
+            Dim subtitleIndex As Integer
 
             myOutputDir = txtOutPut.Text
             myFileName = ""
@@ -183,7 +183,7 @@ Partial Public Class frmMain
             If btnMPG.Checked = True Then
                 ' Frame rate, audio and size settings are applied only for VCD (6) and SVCD (7).
                 ' The other MPEG types keep whatever MPEG values the control already holds.
-                Select Case Me.cboMpegType.SelectedIndex()
+                Select Case Me.cboMpegType.SelectedIndex
                     Case 0
                         .OutputType = dvdripperLib.MYOUTPUT.MPEG1
                     Case 1
@@ -251,14 +251,14 @@ Partial Public Class frmMain
 
             If btnMP3.Checked Then
                 .OutputType = dvdripperLib.MYOUTPUT.MP3
-                .MP3BitRate = Me.cbomp3BitRate.SelectedItem()
-                .MP3SampleRate = Me.mp3samplerate.Value()
+                .MP3BitRate = Me.cbomp3BitRate.SelectedItem
+                .MP3SampleRate = Me.mp3samplerate.Value
                 myFileName = "mp3"
             End If
 
             If btnWMA.Checked Then
 
-                .WMVProfile = .FindWMVProfile(CType(Me.wmvAudioComboBox.SelectedItem(), String))
+                .WMVProfile = .FindWMVProfile(CType(Me.wmvAudioComboBox.SelectedItem, String))
                 .OutputType = dvdripperLib.MYOUTPUT.WMA
 
                 myFileName = "wma"
@@ -302,7 +302,7 @@ Partial Public Class frmMain
             .SetTitle(job.numTitle)
             ' Language and subtitle come from the title's current selections in currentDVD, not
             ' from the values stored in the job by AddJob.
-            .Language = currentDVD.Item(currentDVD.SelectedTitle()).SelectedLanguage()
+            .Language = currentDVD.Item(currentDVD.SelectedTitle).SelectedLanguage
 
             If btnEasyMode.Checked = True Then
                 bUseSubtitles = btnSubtitles.Checked
@@ -313,28 +313,28 @@ Partial Public Class frmMain
             End If
 
             If bUseSubtitles Then
-                m_n_Sub = currentDVD.Item(currentDVD.SelectedTitle()).SelectedSubtitle()
+                subtitleIndex = currentDVD.Item(currentDVD.SelectedTitle).SelectedSubtitle
             Else
                 ' -1 is passed as the subtitle when subtitles are off.
-                m_n_Sub = -1
+                subtitleIndex = -1
             End If
 
-            Dim m_n_count As Integer
-            m_n_count = 1
+            Dim copyNumber As Integer
+            copyNumber = 1
 
             ' Output name is "{DiskTitle}_Title_{n}.{ext}". If that file exists, a counter from 2
             ' upward is added, e.g. "X_Title_1.mp4", then "X_Title_1_[2].mp4". GetParentPath
             ' recovers the folder because myOutputDir now holds a full file path.
             myOutputDir = My.Computer.FileSystem.CombinePath(myOutputDir, String.Format("{0}_Title_{1}.{2}", currentDVD.DiskTitle, job.numTitle, myFileName))
             While File.Exists(myOutputDir)
-                m_n_count = m_n_count + 1
-                myOutputDir = My.Computer.FileSystem.CombinePath(My.Computer.FileSystem.GetParentPath(myOutputDir), String.Format("{0}_Title_{1}_[{3}].{2}", currentDVD.DiskTitle, job.numTitle, myFileName, m_n_count))
+                copyNumber = copyNumber + 1
+                myOutputDir = My.Computer.FileSystem.CombinePath(My.Computer.FileSystem.GetParentPath(myOutputDir), String.Format("{0}_Title_{1}_[{3}].{2}", currentDVD.DiskTitle, job.numTitle, myFileName, copyNumber))
             End While
 
 
-            .SubTitle = m_n_Sub
+            .SubTitle = subtitleIndex
 
-            .UseDeinterlace() = chkDeinterlace.Checked
+            .UseDeinterlace = chkDeinterlace.Checked
             ' All output, title, language and subtitle settings must be in place before
             ' InitControl and StartRip.
             .InitControl()
@@ -379,14 +379,14 @@ Partial Public Class frmMain
     Private Sub DVDR_Playing(ByVal sender As Object, ByVal e As AxdvdripperLib._DdvdripperEvents_PlayingEvent) Handles DVDR.Playing
         Try
             lblPosition.Text = formatTimeLen(e.iPos)
-            lblTotalDuration.Text = formatTimeLen(currentDVD.Item(currentDVD.SelectedTitle()).CropEnd)
+            lblTotalDuration.Text = formatTimeLen(currentDVD.Item(currentDVD.SelectedTitle).CropEnd)
 
-            lblTitleNum.Text = xmlLang.GetElementsByTagName("item12").Item(0).Attributes("value").Value & ": " & currentDVD.SelectedTitle()
+            lblTitleNum.Text = xmlLang.GetElementsByTagName("item12").Item(0).Attributes("value").Value & ": " & currentDVD.SelectedTitle
             If btnPreviewStop.Enabled = False Then btnPreviewStop.Enabled = True
             If btnPreviewPlay.Enabled = True Then btnPreviewPlay.Enabled = False
             ' Marks the app as previewing and remembers the position per title.
             currentStat = appStatus.statPreview
-            currentDVD.Item(currentDVD.SelectedTitle()).previewPos = e.iPos
+            currentDVD.Item(currentDVD.SelectedTitle).previewPos = e.iPos
         Catch ex As Exception
 
         End Try
@@ -455,28 +455,27 @@ Partial Public Class frmMain
     ''' last one clipped to CropEnd.
     ''' </summary>
     Public Sub CreateSplittedTask(ByVal titleNum As Long, ByVal chunkSize As Long)
-        Dim m_cp_end, m_n_chunk As Double
+        Dim chunkEnd, chunkLength As Double
 
 
-        m_n_chunk = chunkSize * 60
-        Dim t1 As Long = titleNum
-        Dim t2 As Double
+        chunkLength = chunkSize * 60
+        Dim chunkLimit As Double
 
-        t2 = currentDVD.Item(CInt(t1)).CropStart + currentDVD.Item(CInt(t1)).CropEnd
+        chunkLimit = currentDVD.Item(titleNum).CropStart + currentDVD.Item(titleNum).CropEnd
         ' Splitting happens only when the chunk length is above 0 and below CropStart + CropEnd.
         ' Otherwise the whole cropped range becomes a single job.
-        If m_n_chunk > 0 And m_n_chunk < t2 Then
-            For I As Double = currentDVD.Item(CInt(t1)).CropStart To currentDVD.Item(CInt(t1)).CropEnd Step m_n_chunk
-                If (I + m_n_chunk - 1) >= currentDVD.Item(CInt(t1)).CropEnd Then
-                    m_cp_end = currentDVD.Item(CInt(t1)).CropEnd
+        If chunkLength > 0 And chunkLength < chunkLimit Then
+            For I As Double = currentDVD.Item(titleNum).CropStart To currentDVD.Item(titleNum).CropEnd Step chunkLength
+                If (I + chunkLength - 1) >= currentDVD.Item(titleNum).CropEnd Then
+                    chunkEnd = currentDVD.Item(titleNum).CropEnd
                 Else
-                    m_cp_end = (I + m_n_chunk - 1)
+                    chunkEnd = (I + chunkLength - 1)
                 End If
-                Console.WriteLine(String.Format("start: {0} end: {1}", I, m_cp_end))
-                AddJob(CInt(t1), I, m_cp_end)
+                Console.WriteLine(String.Format("start: {0} end: {1}", I, chunkEnd))
+                AddJob(titleNum, I, chunkEnd)
             Next
         Else
-            AddJob(CInt(t1), currentDVD.Item(CInt(t1)).CropStart, currentDVD.Item(CInt(t1)).CropEnd)
+            AddJob(titleNum, currentDVD.Item(titleNum).CropStart, currentDVD.Item(titleNum).CropEnd)
         End If
 
     End Sub
@@ -490,24 +489,24 @@ Partial Public Class frmMain
         If Me.btnEasyMode.Checked Then
             If Me.btnMovie.Checked Then
                 If Me.chkSplitChunks.Checked Then
-                    CreateSplittedTask(currentDVD.MainTitleNum(), Me.cboChunkSize.Value)
+                    CreateSplittedTask(currentDVD.MainTitleNum, Me.cboChunkSize.Value)
                 Else
-                    AddJob(currentDVD.MainTitleNum(), currentDVD.Item(currentDVD.MainTitleNum()).CropStart(), currentDVD.Item(currentDVD.MainTitleNum()).CropEnd())
+                    AddJob(currentDVD.MainTitleNum, currentDVD.Item(currentDVD.MainTitleNum).CropStart, currentDVD.Item(currentDVD.MainTitleNum).CropEnd)
                 End If
             End If
             If Me.btnExtras.Checked Then
                 ' Extras need every title, so the full map is read on demand. Titles are numbered
                 ' from 1 and the main title is skipped.
-                If currentDVD.isFullMap() = False Then
+                If currentDVD.isFullMap = False Then
                     readFullDVDMap()
                 End If
 
-                For i = 1 To currentDVD.titleCount()
+                For i = 1 To currentDVD.titleCount
                     If i <> currentDVD.MainTitleNum Then
                         If Me.chkSplitChunks.Checked Then
                             CreateSplittedTask(i, Me.cboChunkSize.Value)
                         Else
-                            AddJob(i, currentDVD.Item(i).CropStart(), currentDVD.Item(i).CropEnd())
+                            AddJob(i, currentDVD.Item(i).CropStart, currentDVD.Item(i).CropEnd)
                         End If
 
                     End If
@@ -533,7 +532,7 @@ Partial Public Class frmMain
                     If currentDVD.Item(tNum).Splitted Then
                         CreateSplittedTask(tNum, currentDVD.Item(tNum).SplitEvery)
                     Else
-                        AddJob(tNum, currentDVD.Item(tNum).CropStart(), currentDVD.Item(tNum).CropEnd())
+                        AddJob(tNum, currentDVD.Item(tNum).CropStart, currentDVD.Item(tNum).CropEnd)
                     End If
                 End If
             Next
@@ -588,12 +587,13 @@ Partial Public Class frmMain
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         Try
-            ' The drive list is reloaded whenever a message has WParam 32768 or 32772. Every
-            ' message is still passed on to the base handler afterwards.
+            ' The drive list is reloaded whenever a message has WParam DBT_DEVICEARRIVAL or
+            ' DBT_DEVICEREMOVECOMPLETE. Every message is still passed on to the base handler
+            ' afterwards.
             Select Case (m.WParam.ToInt32())
-                Case 32768
+                Case DBT_DEVICEARRIVAL
                     LoadDrives()
-                Case 32772
+                Case DBT_DEVICEREMOVECOMPLETE
                     LoadDrives()
             End Select
             MyBase.WndProc(m)

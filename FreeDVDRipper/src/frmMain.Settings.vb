@@ -140,7 +140,6 @@ Partial Public Class frmMain
 
       rbnSupport.Text = xmlDoc.GetElementsByTagName("item52").Item(0).Attributes("value").Value
       easyBar.Text = xmlDoc.GetElementsByTagName("item53").Item(0).Attributes("value").Value
-      xmlLang = Nothing
       ' The parsed document is kept in xmlLang only after all controls have been updated from it.
       xmlLang = xmlDoc
 
@@ -158,7 +157,7 @@ Partial Public Class frmMain
   ''' </summary>
   Public Sub CheckUpdates(ByRef NoSilent As Boolean)
     On Error Resume Next
-    Dim downloadPath As String
+    Dim newVersion As String
     Dim vUpdate As String
     Dim currVersion As Version
 
@@ -171,18 +170,18 @@ Partial Public Class frmMain
 
     vUpdate = MyWebClient.DownloadString(String.Format("http://www.product-site.example/API/update.php?version={0}.{1}.{2}.{3}", currVersion.Major, currVersion.Minor, currVersion.Build, currVersion.Revision))
     If Err.Number <> 0 And NoSilent Then MessageBox.Show(Err.Description, "No updates", MessageBoxButtons.OK, MessageBoxIcon.Error)
-    downloadPath = GetQueryStringVar(vUpdate, " current")
+    newVersion = GetQueryStringVar(vUpdate, " current")
 
     ' Len returns 0 for an empty or missing reply, which converts to False and skips the whole
     ' version check.
-    If Len(downloadPath) Then
+    If Len(newVersion) Then
       ' If the reply is not a valid version string, the constructor fails and thisVersion stays
       ' Nothing. Version.CompareTo(Nothing) returns 1, so this falls to the "no updates" branch.
-      Dim thisVersion As New Version(downloadPath)
+      Dim thisVersion As New Version(newVersion)
 
       If My.Application.Info.Version.CompareTo(thisVersion) < 0 Then
         'Update Found!
-        If MessageBox.Show(String.Format(getLangString("item43"), downloadPath), "New update", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+        If MessageBox.Show(String.Format(getLangString("item43"), newVersion), "New update", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
           Shell("explorer ""http://www.product-site.example/download_update.php""")
         End If
       Else

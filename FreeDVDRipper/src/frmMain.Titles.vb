@@ -172,7 +172,6 @@ Partial Public Class frmMain
     Private Sub DisplayTitle(ByRef titleNum As Integer)
 
         On Error Resume Next
-        Dim result As Boolean
         Dim indx As Integer
         Dim chkInclude As DataGridViewCheckBoxCell
         Dim cboAudio As DataGridViewComboBoxCell
@@ -186,7 +185,7 @@ Partial Public Class frmMain
         ' SetTitle is called only when the title changes.
         If (currentDVD.SelectedTitle <> titleNum) Then
             currentDVD.SelectedTitle = titleNum
-            result = DVDR.SetTitle(titleNum)
+            DVDR.SetTitle(titleNum)
 
         Else
 
@@ -227,7 +226,6 @@ Partial Public Class frmMain
 
     Private Function formatTimeLen(ByRef secs As Double) As String
 
-        Dim diff As TimeSpan = Now.Subtract(Now)
         Dim d As New DateTime
 
         Try
@@ -380,8 +378,6 @@ Partial Public Class frmMain
 
     Private Sub titlesBox_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles titlesBox.CellContentClick
         Static lastIndex As Integer = -1
-        Static row As DataGridViewRow
-        Static tTitleNum As Integer
         If lastIndex = e.RowIndex Then
             Exit Sub
         End If
@@ -564,7 +560,7 @@ Partial Public Class frmMain
                 For i = 0 To titlesBox.Rows.Count - 1
                     ' The grid row is found by the title number in clmTitle, because row order
                     ' need not match title numbers.
-                    If Val(titlesBox.Rows(i).Cells("clmTitle").Value) = Val(TitleSelectedForCrop) Then
+                    If Val(titlesBox.Rows(i).Cells("clmTitle").Value) = TitleSelectedForCrop Then
                         ' The "Full" link is replaced by the cropped length, e.g. 00:04:30.
                         titlesBox.Rows(i).Cells("clmLinks").Value = formatTimeLen(TitleNewEnd - TitleNewStart)
                         Exit For

@@ -9,7 +9,7 @@ Module modURLFunctions
         'Notes:     - Returns the first instance of a query variable
         '******************************************************************************
         On Error Resume Next
-        Dim i As Long
+        Dim i As Integer
         Dim qVars() As String
         Dim qParts() As String
 
@@ -26,9 +26,9 @@ Module modURLFunctions
         qVars = sURL.Split("&"c)
         ' Pairs without "=" split into one element and are skipped; names are compared trimmed and
         ' lower-cased.
-        For i = 0 To CLng(qVars.GetLength(0) - 1)
+        For i = 0 To qVars.GetLength(0) - 1
             ' Split the name/value pairs
-            qParts = qVars(CInt(i)).Split(New Char() {"="c}, 2)
+            qParts = qVars(i).Split(New Char() {"="c}, 2)
             ' Make sure we've got a valid array here.
             If qParts.GetLength(0) > 1 Then
                 ' Convert the 'name' piece to lowercase to avoid problems 

@@ -483,7 +483,7 @@ namespace dvdripperLib
             // exposes through its connection point.
             System.Guid tmpIID = new System.Guid(new byte[16] {118, 35, 83, 229, 187, 106, 110, 78, 171, 165, 221, 152, 210, 6, 254, 133});
             m_ConnectionPointContainer.FindConnectionPoint(ref tmpIID, out tmpConnectionPoint);
-            m_ConnectionPoint = ((System.Runtime.InteropServices.ComTypes.IConnectionPoint)(tmpConnectionPoint));
+            m_ConnectionPoint = tmpConnectionPoint;
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
         
